@@ -55,7 +55,7 @@ Public Enum ICONNECTIONSTATUS
     ETH
 End Enum
 
-Module RalreRel
+Public Module RalreRel
     Public Structure EmualtorEnumeratorItems
         Dim PHYSN As System.String
         Dim SN As System.String
@@ -130,5 +130,6 @@ Module RalreRel
         PARAM_DELAY_STEP
         PARAM_TEMPERATURE_RAGE
         PARAM_PULSED_RESET_MAX_LIMIT
+        PARAM_RISE_TIME_DRC_INTERPOLED
     End Enum
 End Module

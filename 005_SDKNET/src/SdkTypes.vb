@@ -110,6 +110,7 @@ End Enum
 Public Structure DoutPin
     Dim DoutMode As DoutModes
     Dim PulseLen As Integer
+    Dim Delay As Integer
 End Structure
 <Serializable()>
 Public Enum DoutModes
@@ -754,7 +755,7 @@ Public Structure BaselineNodes
     ''' <summary>
     ''' Nothing on a new instance, so code must check it before indexing.
     ''' </summary>
-    Dim c() As BaselineNode
+    Dim f() As BaselineNode
 End Structure
 <Serializable()>
 Public Enum CustomShapeMode

@@ -1,0 +1,85 @@
+// Stand-in for the DevExpress.XtraLayout library (layout control, items, groups), written from the calls the DDE
+// Control program (001_DDEControl/src) makes. The controls keep their own designer bounds; the layout control draws
+// each item's caption (Text) in the item's text area, left of its control.
+using System.Collections.ObjectModel;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+using DevExpress.Utils;
+
+namespace DevExpress.XtraLayout
+{
+    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize }
+    public enum SizeConstraintsType { Default, SupportHorzAlignment, Custom }
+
+    public class BaseLayoutItem : Component, ISupportInitialize
+    {
+        public string Name { get; set; }
+        public string Text { get; set; }
+        public string CustomizationFormText { get; set; }
+        public bool TextVisible { get; set; } = true;
+        public Point Location { get; set; }
+        public Size Size { get; set; }
+        public Size TextSize { get; set; }
+        public bool AllowHotTrack { get; set; }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class LayoutControlItem : BaseLayoutItem
+    {
+        public Control Control { get; set; }
+        public Size MaxSize { get; set; }
+        public Size MinSize { get; set; }
+        public SizeConstraintsType SizeConstraintsType { get; set; }
+        public TextAlignModeItem TextAlignMode { get; set; }
+        public int TextToControlDistance { get; set; }
+    }
+
+    public class EmptySpaceItem : BaseLayoutItem { }
+
+    public class LayoutItemCollection : Collection<BaseLayoutItem>
+    {
+        public void AddRange(BaseLayoutItem[] items) { foreach (var i in items) Add(i); }
+    }
+
+    public class LayoutControlGroup : BaseLayoutItem
+    {
+        public LayoutItemCollection Items { get; } = new LayoutItemCollection();
+        public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
+        public bool GroupBordersVisible { get; set; } = true;
+    }
+
+    public class LayoutControl : Panel, ISupportInitialize
+    {
+        // Distance from an item's corner to its content (group and item padding).
+        const int Indent = 12;
+        LayoutControlGroup root;
+
+        public LayoutControl() { AutoScroll = true; }
+
+        public LayoutControlGroup Root { get { return root; } set { root = value; Invalidate(); } }
+
+        public void BeginInit() { }
+        public void EndInit() { Invalidate(); }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            if (root != null) DrawCaptions(e.Graphics, root);
+        }
+
+        void DrawCaptions(Graphics g, LayoutControlGroup group)
+        {
+            foreach (var item in group.Items)
+            {
+                if (item is LayoutControlGroup) { DrawCaptions(g, (LayoutControlGroup)item); continue; }
+                if (!item.TextVisible || string.IsNullOrEmpty(item.Text) || item.TextSize.Width <= 0) continue;
+                var area = new Rectangle(item.Location.X + Indent + AutoScrollPosition.X, item.Location.Y + Indent + AutoScrollPosition.Y,
+                    item.TextSize.Width, item.Size.Height - 4);
+                TextRenderer.DrawText(g, item.Text, Font, area, ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.Left);
+            }
+        }
+    }
+}

@@ -303,7 +303,7 @@ Public Class BaselineCtrl
         Globals.GetSNandCHFromAddressString(Address, sn, ch)
         Dim baseline_window As BaselineEditor = New BaselineEditor(Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration, Address)
         ' ShowDialog blocks, so newBl and newBlk are read only after the editor closes.
-        baseline_window.ShowDialog()
+        If baseline_window.ShowDialog() <> DialogResult.OK Then Exit Sub
         Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes = baseline_window.newBl
         Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineKeyNodes = baseline_window.newBlk
 

@@ -23,13 +23,13 @@ Partial Public Class DDEMainWin
         User2.RelistEmulator()
 
         Dim hello As EmulatorController = FindEmulatorBySN(CGV.GetCurrentEmulator)
-        If hello.cfg.Config.InstrumentVersion = DDE_Control.InstrumentVersion.DT5800D Or hello.cfg.Config.InstrumentVersion = DDE_Control.InstrumentVersion.DEMO Then
+        If hello.cfg.Config.InstrumentVersion = InstrumentVersion.DT5800D Or hello.cfg.Config.InstrumentVersion = InstrumentVersion.DEMO Then
             BarButtonItem18.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
         Else
             BarButtonItem18.Visibility = DevExpress.XtraBars.BarItemVisibility.OnlyInCustomizing
         End If
 
-        If hello.cfg.Config.InstrumentVersion = DDE_Control.InstrumentVersion.DT5800S Or hello.cfg.Config.InstrumentVersion = DDE_Control.InstrumentVersion.DT5850S Or hello.cfg.Config.InstrumentVersion = DDE_Control.InstrumentVersion.DT4800 Then
+        If hello.cfg.Config.InstrumentVersion = InstrumentVersion.DT5800S Or hello.cfg.Config.InstrumentVersion = InstrumentVersion.DT5850S Or hello.cfg.Config.InstrumentVersion = InstrumentVersion.DT4800 Then
             RibbonPageGroup4.Visible = False
         Else
             RibbonPageGroup4.Visible = True
@@ -48,7 +48,7 @@ Partial Public Class DDEMainWin
 
     Private Sub DDEMainWin_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         InitializeSystem()
-        AddEmulator("NI05DEMO", DDE_Control.ConnectionMode.USB3)
+        AddEmulator("NI05DEMO", ConnectionMode.USB3)
 
         TableLayoutPanel1.Controls.Add(User1)
         TableLayoutPanel1.Controls.Add(User2)

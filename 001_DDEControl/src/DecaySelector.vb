@@ -1,4 +1,4 @@
-Public Class DecaySelector
+Class DecaySelector
     Inherits DevExpress.XtraEditors.XtraForm
     Public ConversionLSBKevV As ConversionTools
 

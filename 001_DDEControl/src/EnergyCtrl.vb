@@ -294,7 +294,7 @@ Public Class EnergyCtrl
 
         If (editor.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
 
-            FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum = editor.InputSpectrum
+            FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum = editor.LoadedSpectrum
             FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.EnergySpectrumFile = editor.InputSpectrumFile
             Dim temp1 As New Spectrum
 

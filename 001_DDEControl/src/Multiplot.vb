@@ -533,7 +533,7 @@ Public Class multiplot
 
             If CurEmulator.ReadActivationStatus(sactiv, stime, sgrace_period) Then
                 If (sactiv = 0) Then
-                    If (sgrace_period = Not 0) Then
+                    If (sgrace_period <> 0) Then
                         DDEMainWin.UpdateMessageStatus("Instrument SN: " & CurEmulator.cfg.Config.SerialNumber & "  is in not activated. Grace period is expired.")
                     Else
                         ' stime is the elapsed time in seconds, out of a 512 s grace period. For

@@ -41,12 +41,13 @@ Class PeriodicTable
 
         Dim DS As DataSet = New DataSet()
         Dim connStr As String = MDBConnString_
-        Dim connObj As OleDb.OleDbConnection = New OleDb.OleDbConnection(connStr)
+        Dim connObj As OleDb.OleDbConnection
         Dim cmdObj As OleDb.OleDbCommand
         Dim dtTable As DataTable
 
 
         Try
+            connObj = New OleDb.OleDbConnection(connStr)
             connObj.Open()
 
             cmdObj = New OleDb.OleDbCommand(Str, connObj)

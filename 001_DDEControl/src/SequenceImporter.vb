@@ -52,7 +52,6 @@ Public Class SequenceImporter
             Me.Seq = Nothing
             Me.SeqFile = Nothing
             Me.DialogResult = Windows.Forms.DialogResult.Abort
-            Me.Close()
 
             Return
         Else
@@ -215,7 +214,7 @@ Public Class SequenceImporter
     End Sub
 
     Private Sub SequenceImporter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        If Not Seq.isValid Then Me.DialogResult = Windows.Forms.DialogResult.Abort
     End Sub
 
     ''' <summary>

@@ -48,7 +48,7 @@ Partial Public Class ShapeCtrl
                 selShape.FrindlyName = IO.Path.GetFileNameWithoutExtension(Filename)
                 selShape.points = newsample
                 FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id) = selShape
-                FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).Probability = Prob0.Value
+                FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).Probability = {Prob0, Prob1, Prob2, Prob3}(id).Value
                 replot()
                 ' The new shape is pushed to the emulator right after it is stored.
                 FindEmulatorBySN(SN).Update_Shape_Custom(CH)
@@ -69,6 +69,7 @@ Partial Public Class ShapeCtrl
         ' value is only highlighted, and the trackbar is left as it was.
         If Prob0.Value > Prob0t.Properties.Maximum * 4 Then
             Prob0.BackColor = Color.LightYellow
+            BARDisabled = False
             Exit Sub
         Else
             Prob0.BackColor = Color.Transparent
@@ -206,6 +207,7 @@ Partial Public Class ShapeCtrl
         BARDisabled = True
         If Prob1.Value > Prob1t.Properties.Maximum * 4 Then
             Prob1.BackColor = Color.LightYellow
+            BARDisabled = False
             Exit Sub
         Else
             Prob1.BackColor = Color.Transparent
@@ -219,6 +221,7 @@ Partial Public Class ShapeCtrl
         BARDisabled = True
         If Prob2.Value > Prob2t.Properties.Maximum * 4 Then
             Prob2.BackColor = Color.LightYellow
+            BARDisabled = False
             Exit Sub
         Else
             Prob2.BackColor = Color.Transparent
@@ -232,6 +235,7 @@ Partial Public Class ShapeCtrl
         BARDisabled = True
         If Prob3.Value > Prob3t.Properties.Maximum * 4 Then
             Prob3.BackColor = Color.LightYellow
+            BARDisabled = False
             Exit Sub
         Else
             Prob3.BackColor = Color.Transparent

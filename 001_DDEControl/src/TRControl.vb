@@ -134,7 +134,7 @@ Public Class TRControl
         Dim sn As String
         Dim ch As Integer
         Call GetSNandCHFromAddressString(Address, sn, ch)
-        CalcEdit5.Value = CDec(FindEmulatorBySN(sn).CB_ClampToRange(RalreRel.Capabilities.PARAM_GLOBAL_OFFSET, CDbl(CalcEdit5.Value)))
+        CalcEdit5.Value = CDec(FindEmulatorBySN(sn).CB_ClampToRange(RalreRel.Capabilities.PARAM_PULSED_RESET_MAX_LIMIT, CDbl(CalcEdit5.Value)))
         CalcEdit4.Value = CDec(Math.Round(FindEmulatorBySN(sn).cfg.Config.Channel(ch).Conversions.LSBToV(CInt(CalcEdit5.Value)), 4))
         BARDisabled = True
         ' The ramp amplitude slider covers 0 to 16384 LSB.

@@ -13,6 +13,7 @@ Imports System.Reflection
 <Assembly: AssemblyProduct("RENVOLOR Digital Detector Emulator Control Software")>
 <Assembly: AssemblyCopyright("Copyright © TelsaLio S.R.L.")>
 <Assembly: AssemblyTrademark("")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("DDEControl.Tests")>
 
 ' Version information for an assembly consists of the following four values:
 '

@@ -392,7 +392,7 @@ Friend Module Globals
 
         Public Sub Update_Energy_Sequence(ch As Integer)
             Dim sequence As Sequence = cfg.Config.Channel(ch).EnergyConfiguration.LoadedSequence
-            SendArray(ch, "EnergySequence", If(sequence.isValid, sequence.P, Nothing))
+            SendArray(ch, "EnergySequence", If(sequence.isValid, sequence.P.Take(sequence.length), Nothing))
         End Sub
 
         ''' <summary>Time base: mode, rate, pile-up limit, dead time and the time sequence (us).</summary>

@@ -47,11 +47,15 @@ namespace DevExpress.XtraEditors
 
         protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); FitHeight(); }
         protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); FitHeight(); }
-        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); FitHeight(); }
+        // Only a new width refits: a height the parent's layout sets is kept, or the two would resize each other forever.
+        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); if (Width != fittedWidth) FitHeight(); }
+
+        int fittedWidth = -1;
 
         void FitHeight()
         {
             if (autoSizeMode != LabelAutoSizeMode.Vertical || Dock != DockStyle.None || Width <= 0) return;
+            fittedWidth = Width;
             Height = TextRenderer.MeasureText(Text, Font, new Size(Width, int.MaxValue), TextFormatFlags.WordBreak).Height;
         }
     }

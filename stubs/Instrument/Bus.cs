@@ -23,10 +23,10 @@ namespace Instrument
         public const string DemoSerial = "NI05DEMO";
         static readonly HashSet<string> located = new HashSet<string>();
 
-        /// <summary>The settings file beside this assembly.</summary>
+        /// <summary>The settings file beside this assembly (where it was loaded from, also when the test runner shadow-copies it).</summary>
         public static string SettingsFile
         {
-            get { return Path.Combine(Path.GetDirectoryName(typeof(Bus).Assembly.Location), "Instruments.txt"); }
+            get { return Path.Combine(Path.GetDirectoryName(new Uri(typeof(Bus).Assembly.CodeBase).LocalPath), "Instruments.txt"); }
         }
 
         /// <summary>Every instrument of the settings file plus the demo; the file is read each time.</summary>

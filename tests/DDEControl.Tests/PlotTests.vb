@@ -1,0 +1,128 @@
+''' <summary>
+''' The plot area: its tile bar and buttons, the Plot page of the ribbon, and what the plot timer
+''' reads from the instrument (run faster here so a test waits less).
+''' </summary>
+Public Class PlotTests
+    Implements IDisposable
+
+    ''' <summary>Leaves the program as it starts, for the tests that follow.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fresh()
+        ClickTile("CH 1")
+        ClickRibbon("Spectrum Only")
+    End Sub
+
+    Private Shared Function Plots() As multiplot
+        Return MainWindow().User2
+    End Function
+
+    Private Shared Function Charts() As List(Of Gigasoft.ProEssentials.Pesgo)
+        Return FindAll(Of Gigasoft.ProEssentials.Pesgo)(Plots())
+    End Function
+
+    ''' <summary>Clicks the tile-bar element showing text (the tiles are buttons of the bar).</summary>
+    Private Shared Sub ClickTile(text As String)
+        Application.DoEvents()
+        FindAll(Of Button)(FindAll(Of DevExpress.XtraBars.Navigation.TileNavPane)(Plots())(0)).Find(Function(b) b.Text = text).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a right-hand button of the tile bar (they carry a glyph and no text).</summary>
+    Private Shared Sub ClickBarButton(index As Integer)
+        Application.DoEvents()
+        FindAll(Of Button)(FindAll(Of DevExpress.XtraBars.Navigation.TileNavPane)(Plots())(0)).FindAll(Function(b) b.Text = "" AndAlso b.Parent.Dock = DockStyle.Right)(index).PerformClick()
+    End Sub
+
+    Private Shared Sub Ticks(ms As Integer)
+        Plots().Timer1.Interval = 20
+        Pump(ms)
+        Plots().Timer1.Interval = 100
+    End Sub
+
+    <Fact>
+    Public Sub TilesAndLayoutsRelayTheLiveSpectrumAndSignal()
+        Fresh()
+        Enable(0)
+        Demo().cfg.Config.Channel(0).EnergyConfiguration.Energy = 4000
+        Demo().Update_Energy(0)
+        ClickTile("CH 1")
+        ClickRibbon("Spectrum Only")
+        Assert.Single(Charts())
+        Ticks(300)
+        Dim chart As Gigasoft.ProEssentials.Pesgo = Charts()(0)
+        Assert.True(chart.PeData.Y(0, 1000) > 0)
+        Assert.Equal(0, chart.PeData.Y(0, 900))
+        ClickTile("CH ALL")
+        Assert.Equal(2, Charts().Count)
+        ClickRibbon("Energy + Signal")
+        Assert.Equal(4, Charts().Count)
+        ClickTile("CH 1")
+        ClickRibbon("Rate History")
+        Assert.NotEmpty(FindAll(Of PlotHist)(Plots()))
+    End Sub
+
+    <Fact>
+    Public Sub ResetClearsTheSpectrumScaleCyclesUnitsAndFreezeStopsReading()
+        Fresh()
+        Enable(0)
+        ClickTile("CH 1")
+        ClickRibbon("Spectrum Only")
+        Ticks(200)
+        ' The right-hand buttons: "Reset / Auto Scale", then "Change Scale".
+        ClickBarButton(0)
+        Dim buf(4096) As Double
+        Demo().LoopbackGetSpectrum(buf, 0)
+        Assert.True(buf.Sum() < 50)
+        Dim labels As New List(Of String)
+        For i As Integer = 1 To 3
+            ClickBarButton(1)
+            Ticks(60)
+            labels.Add(Charts()(0).PeString.XAxisLabel)
+        Next
+        Assert.Equal({"(Volts)", "(KeV)", "(channels)"}, labels)
+        ClickRibbon("Freeze")
+        Ticks(60)
+        Dim frozen As Double = Charts()(0).PeData.Y(0, 500)
+        Ticks(200)
+        Assert.Equal(frozen, Charts()(0).PeData.Y(0, 500))
+        ClickRibbon("  Run  ")
+        Ticks(200)
+        Assert.NotEqual(frozen, Charts()(0).PeData.Y(0, 500))
+    End Sub
+
+    <Fact>
+    Public Sub ExportWaveformWritesTheAverageOfTheAnalogInput()
+        Fresh()
+        Enable(0)
+        ClickTile("ANALOG INPUT")
+        Dim main As DDEMainWin = MainWindow()
+        main.BarEditItem2.EditValue = 3
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "average.csv")
+        If File.Exists(path) Then File.Delete(path)
+        Using Answering(PickFile(path))
+            ClickOn("ADC Input", "Export Waveform")
+        End Using
+        Dim until As Date = Date.Now.AddSeconds(3)
+        While Not File.Exists(path) AndAlso Date.Now < until
+            Ticks(100)
+        End While
+        Dim values() As String = File.ReadAllLines(path).Where(Function(l) l <> "").ToArray()
+        Assert.Equal(4096, values.Length)
+        Assert.InRange(values.Select(Function(v) CDbl(v)).Max(), 32000, 32768)
+    End Sub
+
+    <Fact>
+    Public Sub ExpiredInstrumentIsReportedAsExpired()
+        Dim main As DDEMainWin = MainWindow()
+        AddEmulator("NI05S002", ConnectionMode.USB2)
+        main.EmulatorHasBeenUpdated("NI05S002")
+        Try
+            Ticks(400)
+            Assert.Equal("Instrument SN: NI05S002  is in not activated. Grace period is expired.", main.Messages.Caption)
+        Finally
+            main.EmulatorHasBeenUpdated("NI05DEMO")
+            RemoveEmulator("NI05S002")
+            main.User2.RelistEmulator()
+        End Try
+    End Sub
+End Class

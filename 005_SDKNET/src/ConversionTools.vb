@@ -47,8 +47,10 @@ Public Class ConversionTools
         Return (lsb + Offset()) * Gain() * VoltsPerLSB(Range, Impedance)
     End Function
 
+    ' The panels show volts and keV to 4 decimals and convert them back to LSB on every change, so
+    ' LSB come back as whole DAC codes: the round trip then returns the code that was typed.
     Public Function VToLSB(v As Double) As Double
-        Return v / (Gain() * VoltsPerLSB(Range, Impedance)) - Offset()
+        Return Math.Round(v / (Gain() * VoltsPerLSB(Range, Impedance)) - Offset())
     End Function
 
     ''' <summary>
@@ -56,7 +58,7 @@ Public Class ConversionTools
     ''' and adjusts for the load itself (WG.ADJLoadi), so neither the range nor the load applies.
     ''' </summary>
     Public Function VToLSB2(v As Double) As Double
-        Return v / (HV_ChannelCompensationGain * VoltsPerLSB(ChannelRange.V10, 0)) - HV_ChannelCompensationOffset
+        Return Math.Round(v / (HV_ChannelCompensationGain * VoltsPerLSB(ChannelRange.V10, 0)) - HV_ChannelCompensationOffset)
     End Function
 
     ''' <summary>Through the two calibration points; 1 keV a LSB until a calibration is applied.</summary>
@@ -66,8 +68,8 @@ Public Class ConversionTools
     End Function
 
     Public Function KeVToLSB(kev As Double) As Double
-        If Not LSB_KeV_isValid OrElse Points.Point2.KeV = Points.Point1.KeV Then Return kev
-        Return Points.Point1.LSB + (kev - Points.Point1.KeV) * (Points.Point2.LSB - Points.Point1.LSB) / (Points.Point2.KeV - Points.Point1.KeV)
+        If Not LSB_KeV_isValid OrElse Points.Point2.KeV = Points.Point1.KeV Then Return Math.Round(kev)
+        Return Math.Round(Points.Point1.LSB + (kev - Points.Point1.KeV) * (Points.Point2.LSB - Points.Point1.LSB) / (Points.Point2.KeV - Points.Point1.KeV))
     End Function
 
     Public Function SampleToT(sample As Double) As Double

@@ -148,10 +148,11 @@ Public Class PanelTests
         ClickRibbon("Energy")
         Dim panel As EnergyCtrl = OpenPanel(Of EnergyCtrl)()
         panel.CalcEdit2.Value = 3000
-        ' The LSB box round-trips through the 4-decimal volts box: 3000 LSB lands on 2999.4.
+        ' The LSB box round-trips through the 4-decimal volts box and must come back as typed.
+        Assert.Equal(3000, Demo().cfg.Config.Channel(0).EnergyConfiguration.Energy)
         Dim s() As Double = Spectrum(0, 200)
-        Assert.True(s(749) > 0)
-        Assert.Equal(s(749), s.Sum())
+        Assert.True(s(750) > 0)
+        Assert.Equal(s(750), s.Sum())
         panel.CalcEdit2.Value = 20000
         Assert.Equal(16383, Demo().cfg.Config.Channel(0).EnergyConfiguration.Energy)
     End Sub

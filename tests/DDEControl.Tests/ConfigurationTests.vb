@@ -8,7 +8,8 @@ Friend NotInheritable Class SavedSettings
 
     Sub New()
         For Each sn In {"NI05DEMO", "NI05D001", "NI05S002", "NI05E003"}
-            before(sn) = If(File.Exists(PathOf(sn)), File.ReadAllBytes(PathOf(sn)), Nothing)
+            before(sn) = Nothing
+            If File.Exists(PathOf(sn)) Then before(sn) = File.ReadAllBytes(PathOf(sn))
         Next
     End Sub
 
@@ -42,7 +43,7 @@ Public Class ConfigurationTests
     Public Sub ExitAsksAndEveryInstrumentIsSaved()
         Dim main As DDEMainWin = MainWindow()
         Using replies As New ModalReplies(ModalReplies.Press("No")), saved As New SavedSettings()
-            ModalReplies.ClickMenu("Exit")
+            ClickMenu("Exit")
             Assert.Equal({"Are you sure you want to close the application?"}, replies.Said)
             Assert.False(main.IsDisposed)
             main.SaveOnExit()
@@ -59,7 +60,7 @@ Public Class ConfigurationTests
         Dim emu As EmulatorController = FindEmulatorBySN(CGV.GetCurrentEmulator)
         emu.cfg.Config.Channel(1).EnergyConfiguration.Energy = 4321
         Using replies As New ModalReplies(ModalReplies.Press("Yes"))
-            ModalReplies.ClickMenu("New")
+            ClickMenu("New")
             Assert.Equal({"All settings will be restored to default. Would you like to continue?"}, replies.Said)
         End Using
         Assert.Equal(2000, emu.cfg.Config.Channel(1).EnergyConfiguration.Energy)
@@ -81,18 +82,18 @@ Public Class ConfigurationTests
         Try
             emu.cfg.Config.Channel(0).TimeConfiguration.Rate = 1234
             Using replies As New ModalReplies(ModalReplies.Choose(file))
-                ModalReplies.ClickMenu("Save As Configuration")
+                ClickMenu("Save As Configuration")
             End Using
             emu.cfg.Config.Channel(0).TimeConfiguration.Rate = 99
             Using replies As New ModalReplies(ModalReplies.Choose(file))
-                ModalReplies.ClickMenu("Load Configuration")
+                ClickMenu("Load Configuration")
             End Using
             Assert.Equal(1234, emu.cfg.Config.Channel(0).TimeConfiguration.Rate)
 
             IO.File.WriteAllText(file, "not a configuration")
             Using replies As New ModalReplies(ModalReplies.Choose(file), ModalReplies.Press("OK"))
-                ModalReplies.ClickMenu("Load Configuration")
-                ModalReplies.WaitFor(Function() replies.Pending = 0)
+                ClickMenu("Load Configuration")
+                WaitFor(Function() replies.Pending = 0)
                 Assert.Single(replies.Said)
                 Assert.StartsWith("The input settings file is not valid. Exception: ", replies.Said(0))
             End Using
@@ -119,7 +120,7 @@ Public Class ConfigurationTests
         Try
             Using replies As New ModalReplies(ModalReplies.Choose(file), ModalReplies.Press("OK"))
                 ClickRibbon("Export Spectrum on File")
-                ModalReplies.WaitFor(Function() replies.Pending = 0)
+                WaitFor(Function() replies.Pending = 0)
                 Assert.Equal({"Spectrum Exported"}, replies.Said)
             End Using
             ' Base64 of salt (16 bytes), IV (16 bytes) and the AES-256 cipher text, key by PBKDF2.

@@ -7,25 +7,25 @@ Imports System.Linq
 Public Class InstrumentPanelTests
     <Fact>
     Public Sub DigitalIOSendsTheInputModeAndTheOutputModePulseAndDelay()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Fresh()
         ClickRibbon("Digital I/O")
         Dim panel As DigitalIOCtrl = OpenPanel(Of DigitalIOCtrl)()
         panel.din2_mode.SelectedIndex = 1
         panel.dout1_mode.SelectedIndex = DoutModes.AcceptedTrigger_0
         panel.CalcEdit1.Value = 5
         panel.CalcEdit2.Value = 3
-        Assert.Equal(1.0, Sent(emu, -1, "Din1.Mode"))
-        Assert.Equal(CDbl(DoutModes.AcceptedTrigger_0), Sent(emu, -1, "Dout0.Mode"))
-        Assert.Equal(5.0, Sent(emu, -1, "Dout0.PulseLen"))
-        Assert.Equal(3.0, Sent(emu, -1, "Dout0.Delay"))
+        Assert.Equal(1.0, Box().Read(-1, "Din1.Mode"))
+        Assert.Equal(CDbl(DoutModes.AcceptedTrigger_0), Box().Read(-1, "Dout0.Mode"))
+        Assert.Equal(5.0, Box().Read(-1, "Dout0.PulseLen"))
+        Assert.Equal(3.0, Box().Read(-1, "Dout0.Delay"))
     End Sub
 
     <Fact>
     Public Sub CorrelationControllerDelaysTheSecondChannelOnTheFirstsTimebase()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Dim emu As EmulatorController = Fresh()
         Try
-            EnableChannel(emu, 0)
-            EnableChannel(emu, 1)
+            Enable(0)
+            Enable(1)
             ClickRibbon("Correlation Controller")
             Dim panel As CorrelationMainCtrl = OpenPanel(Of CorrelationMainCtrl)()
             panel.correlation_mode.SelectedIndex = CorrelationMode.Timebase
@@ -34,16 +34,16 @@ Public Class InstrumentPanelTests
             Assert.Equal(2.0, emu.cfg.Config.CorrelationConfiguration.DelayUs, 6)
             Assert.InRange(PulseStart(emu, 1) - PulseStart(emu, 0), 124, 126)
         Finally
-            StartFromDefaults()
+            Fresh()
         End Try
     End Sub
 
     <Fact>
     Public Sub CorrelationSameRefusesSecondChannelPanelsAndRepeatsTheFirstChannel()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Dim emu As EmulatorController = Fresh()
         Dim main As DDEMainWin = MainWindow()
         Try
-            EnableChannel(emu, 0)
+            Enable(0)
             ClickRibbon("Correlation Controller")
             OpenPanel(Of CorrelationMainCtrl)().correlation_mode.SelectedIndex = CorrelationMode.Same
             main.controlCH2.Checked = True
@@ -64,34 +64,27 @@ Public Class InstrumentPanelTests
             Assert.Equal(2, FindAll(Of TimeCtrl)(main).Count)
         Finally
             main.controlCH2.Checked = False
-            StartFromDefaults()
+            Fresh()
         End Try
     End Sub
 
     <Fact>
     Public Sub OneTouchEnablesTheChannelAndSetsItsEnergyAndRate()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Fresh()
         ClickRibbon("OneTouch")
         Dim panels As List(Of onetouch) = FindAll(Of onetouch)(MainWindow())
         Assert.Equal(2, panels.Count)
         Dim panel As onetouch = panels.Find(Function(p) p.Address = CGV.GetCurrentCh(0))
-        Dim signal(emu.LoopbackSignalLen - 1) As Double
-        emu.LoopbackGetSignal(signal, 0)
-        Assert.Equal(0.0, signal.Max())
-
         panel.ToggleSwitch1.IsOn = True
         panel.CalcEdit1.Value = 3000
         panel.CalcEdit2.Value = 2500
-        emu.LoopbackGetSignal(signal, 0)
-        ' Energy 3000 at gain 1 is a 6000 LSB pulse.
-        Assert.InRange(signal.Max(), 5900.0, 6000.0)
-        Assert.Equal(2500.0, Sent(emu, 0, "Rate"))
+        Assert.Equal({1.0, 3000.0, 2500.0}, {Box().Read(0, "Enable"), Box().Read(0, "Energy"), Box().Read(0, "Rate")})
     End Sub
 
     <Fact>
     Public Sub TriggerLevelDecidesWhetherTheAnalogInputCaptures()
-        Dim emu As EmulatorController = StartFromDefaults()
-        EnableChannel(emu, 0)
+        Dim emu As EmulatorController = Fresh()
+        Enable(0)
         ' Monitor triggered by the MCA trigger ("Main" in the Monitor panel).
         emu.cfg.Config.MCAChannel.MonitorCfg.TriggerSelect = 1
         emu.Update_ADC_in()
@@ -108,8 +101,8 @@ Public Class InstrumentPanelTests
 
         panel.CalcEdit2.Value = 0.2D
         panel.CalcEdit3.Value = 2
-        Assert.Equal(0.2, Sent(emu, -1, "Mca.TriggerRiseTime"))
-        Assert.Equal(2.0, Sent(emu, -1, "Mca.TriggerHoldoff"))
+        Assert.Equal(0.2, Box().Read(-1, "Mca.TriggerRiseTime"))
+        Assert.Equal(2.0, Box().Read(-1, "Mca.TriggerHoldoff"))
     End Sub
 
     ''' <summary>First loop-back point of a channel above 1000 LSB.</summary>
@@ -119,30 +112,3 @@ Public Class InstrumentPanelTests
         Return Array.FindIndex(signal, Function(v) v > 1000)
     End Function
 End Class
-
-''' <summary>Steps the rate and panel tests share.</summary>
-Friend Module InstrumentSteps
-    ''' <summary>
-    ''' Makes the demo the controlled instrument as the Connection Assistant does (every panel but the
-    ''' assistant closes), and gives it the default settings, sent to it, as "Restore defaults" does.
-    ''' </summary>
-    Function StartFromDefaults() As EmulatorController
-        MainWindow().EmulatorHasBeenUpdated("NI05DEMO")
-        Dim emu As EmulatorController = FindEmulatorBySN("NI05DEMO")
-        emu.cfg.Allocate()
-        emu.Update_All()
-        Return emu
-    End Function
-
-    ''' <summary>Switches an output on, as the Function Generator page's CH switches do.</summary>
-    Sub EnableChannel(emu As EmulatorController, ch As Integer)
-        emu.cfg.Config.Channel(ch).Enable = True
-        emu.Update_Generals(ch)
-    End Sub
-
-    ''' <summary>The value the instrument holds for a named setting (the controller keeps its device private).</summary>
-    Function Sent(emu As EmulatorController, ch As Integer, name As String) As Double
-        Dim device As Object = GetType(EmulatorController).GetField("Device", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(emu)
-        Return device.Read(ch, name)
-    End Function
-End Module

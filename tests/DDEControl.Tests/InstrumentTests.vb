@@ -82,7 +82,7 @@ Public Class ConnectionTests
             add.TextEdit1.Text = "127.0.0.1"
             add.CalcEdit1.Value = 8403
             add.SimpleButton1.PerformClick()
-            ModalReplies.WaitFor(Function() replies.Pending = 0)
+            WaitFor(Function() replies.Pending = 0)
             Assert.Equal({"Unable to locate the instrument."}, replies.Said)
         End Using
         Assert.True(add.IsDisposed)
@@ -121,7 +121,7 @@ Public Class ConnectionTests
             Using replies As New ModalReplies(ModalReplies.Press("OK"))
                 form.TextEdit1.Text = "0123-4567-89AB"
                 form.SimpleButton1.PerformClick()
-                ModalReplies.WaitFor(Function() replies.Pending = 0)
+                WaitFor(Function() replies.Pending = 0)
                 Assert.Equal({"The activation code has been refused by the instrument."}, replies.Said)
             End Using
             Assert.StartsWith("Not activated.", form.status.Text)

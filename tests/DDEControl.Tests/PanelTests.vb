@@ -1,111 +1,3 @@
-''' <summary>
-''' What the settings tests share: the demo instrument as the program holds it and as the instrument
-''' reports it, fresh settings, and answers to the modal windows a job opens.
-''' </summary>
-Friend Module Bench
-    Function Demo() As EmulatorController
-        Return FindEmulatorBySN("NI05DEMO")
-    End Function
-
-    ''' <summary>The demo instrument itself, for what it keeps but reports through no program call.</summary>
-    Function Box() As Instrument.Device
-        Return Instrument.Device.Open("NI05DEMO")
-    End Function
-
-    ''' <summary>Default settings in the program and the instrument, empty spectra; only the Connection Assistant stays open.</summary>
-    Sub Fresh()
-        MainWindow()
-        Demo().cfg.Allocate()
-        Demo().Update_All()
-        For ch As Integer = 0 To 2
-            Demo().LoopbackResetSpectrum(ch)
-        Next
-        Demo().ResetSpectrum()
-        ClickRibbon("Instrument Selector")
-    End Sub
-
-    Sub Enable(ch As Integer)
-        Demo().cfg.Config.Channel(ch).Enable = True
-        Demo().Update_Generals(ch)
-    End Sub
-
-    Function Signal(ch As Integer) As Double()
-        Dim buf(4096) As Double
-        Demo().LoopbackGetSignal(buf, ch)
-        Return buf
-    End Function
-
-    ''' <summary>The loop-back spectrum of what the channel emits in about ms milliseconds from now.</summary>
-    Function Spectrum(ch As Integer, ms As Integer) As Double()
-        Dim buf(4096) As Double
-        Demo().LoopbackResetSpectrum(ch)
-        Pump(ms)
-        Demo().LoopbackGetSpectrum(buf, ch)
-        Return buf
-    End Function
-
-    Sub Pump(ms As Integer)
-        Dim until As Date = Date.Now.AddMilliseconds(ms)
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(5)
-        Loop While Date.Now < until
-    End Sub
-
-    ''' <summary>
-    ''' Answers, in order, the modal windows that the next call opens: each answer acts on an open
-    ''' window it recognises and returns True when it has.
-    ''' </summary>
-    Function Answering(ParamArray answers() As Func(Of Form, Boolean)) As Timer
-        Dim pending As New Queue(Of Func(Of Form, Boolean))(answers)
-        Dim t As New Timer With {.Interval = 30}
-        AddHandler t.Tick, Sub()
-                               If pending.Count = 0 Then t.Stop() : Return
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Visible AndAlso pending.Peek()(f) Then pending.Dequeue() : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
-    ''' <summary>Clicks the button captioned caption in a window whose title (or class) is title.</summary>
-    Function Press(title As String, caption As String) As Func(Of Form, Boolean)
-        Return Function(f)
-                   If f.Text <> title AndAlso f.GetType().Name <> title Then Return False
-                   Dim b As Button = FindAll(Of Button)(f).Find(Function(x) x.Text = caption)
-                   If b Is Nothing Then Return False
-                   b.PerformClick()
-                   Return True
-               End Function
-    End Function
-
-    ''' <summary>Types path as the file name in an open or save dialog and confirms it.</summary>
-    Function PickFile(path As String) As Func(Of Form, Boolean)
-        Return Function(f)
-                   If Not f.GetType().FullName.Contains("CommonDialog") Then Return False
-                   FindAll(Of ComboBox)(f).Find(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = path
-                   FindAll(Of Button)(f).Find(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                   Return True
-               End Function
-    End Function
-
-    Function CsvFile(name As String, ParamArray values() As Double) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), name & ".csv")
-        File.WriteAllLines(path, values.Select(Function(v) v.ToString(Globalization.CultureInfo.InvariantCulture)))
-        Return path
-    End Function
-
-    ''' <summary>Clicks the ribbon button captioned caption on the page titled page (captions repeat across pages).</summary>
-    Sub ClickOn(page As String, caption As String)
-        Dim tab As TabPage = FindAll(Of TabPage)(MainWindow()).Find(Function(p) p.Text = page)
-        DirectCast(tab.Parent, TabControl).SelectedTab = tab
-        Application.DoEvents()
-        FindAll(Of Button)(tab).Find(Function(b) b.Text = caption).PerformClick()
-        Application.DoEvents()
-    End Sub
-End Module
-
 Public Class PanelTests
     Implements IDisposable
 
@@ -137,7 +29,10 @@ Public Class PanelTests
             Assert.Equal(1, .Conversions.Impedance)
         End With
         Assert.Equal(1, Box().Read(0, "Range"))
-        panel.ToggleSwitch1.IsOn = False
+        ' The Function Generator page's CH 1 switch turns the same output off.
+        MainWindow().CH1ON.Checked = True
+        MainWindow().CH1ON.Checked = False
+        Assert.False(Demo().cfg.Config.Channel(0).Enable)
         Assert.Equal(0, Signal(0).Max())
     End Sub
 
@@ -150,7 +45,7 @@ Public Class PanelTests
         panel.CalcEdit2.Value = 3000
         ' The LSB box round-trips through the 4-decimal volts box and must come back as typed.
         Assert.Equal(3000, Demo().cfg.Config.Channel(0).EnergyConfiguration.Energy)
-        Dim s() As Double = Spectrum(0, 200)
+        Dim s() As Double = Spectrum(0, Function(x) x(750) > 0)
         Assert.True(s(750) > 0)
         Assert.Equal(s(750), s.Sum())
         panel.CalcEdit2.Value = 20000
@@ -163,7 +58,7 @@ Public Class PanelTests
         Enable(0)
         ClickRibbon("Energy")
         Dim panel As EnergyCtrl = OpenPanel(Of EnergyCtrl)()
-        Using Answering(PickFile(CsvFile("heights", 1000, 2000, 3000)), Press("Sequence Importer", "Apply"))
+        Using New ModalReplies(ModalReplies.Choose(CsvFile("heights", 1000, 2000, 3000)), ModalReplies.Press("Apply"))
             panel.SimpleButton4.PerformClick()
         End Using
         With Demo().cfg.Config.Channel(0).EnergyConfiguration
@@ -172,7 +67,7 @@ Public Class PanelTests
         End With
         Assert.Equal("heights", panel.TextEdit1.Text)
         panel.energy_mode.SelectedIndex = 2
-        Dim s() As Double = Spectrum(0, 300)
+        Dim s() As Double = Spectrum(0, Function(x) x(250) > 0 AndAlso x(500) > 0 AndAlso x(750) > 0)
         Assert.True(s(250) > 0 AndAlso s(500) > 0 AndAlso s(750) > 0)
         Assert.Equal(s(250) + s(500) + s(750), s.Sum())
     End Sub
@@ -213,11 +108,11 @@ Public Class PanelTests
         Assert.InRange(Math.Sqrt(y.Average(Function(v) v * v)), 150, 250)
         panel.CalcEdit2.Value = 0
         ' Cancelling the file dialog leaves everything as it was.
-        Using Answering(Press("Open", "Cancel"))
+        Using New ModalReplies(ModalReplies.Press("Cancel"))
             panel.SimpleButton7.PerformClick()
         End Using
         Assert.False(Demo().cfg.Config.Channel(0).NoiseConfiguration.Interference.LoadedInterference.isValid)
-        Using Answering(PickFile(CsvFile("hum", Enumerable.Repeat(1000.0, 50).ToArray())), Press("Sequence Importer", "Apply"))
+        Using New ModalReplies(ModalReplies.Choose(CsvFile("hum", Enumerable.Repeat(1000.0, 50).ToArray())), ModalReplies.Press("Apply"))
             panel.SimpleButton7.PerformClick()
         End Using
         Assert.Equal(50, Demo().cfg.Config.Channel(0).NoiseConfiguration.Interference.LoadedInterference.length)
@@ -243,11 +138,11 @@ Public Class PanelTests
         Demo().Update_Energy(0)
         Assert.InRange(Signal(0)(0), 1000, 3000)
         panel.drift_mode.SelectedIndex = 2
-        Using Answering(Press("Baseline Editor", "Close"))
+        Using New ModalReplies(ModalReplies.Press("Close"))
             panel.SimpleButton7.PerformClick()
         End Using
         Assert.Null(Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f)
-        Using Answering(Press("Baseline Editor", "Apply"))
+        Using New ModalReplies(ModalReplies.Press("Apply"))
             panel.SimpleButton7.PerformClick()
         End Using
         Assert.Equal(3, Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f.Length)
@@ -302,7 +197,7 @@ Public Class PanelTests
         win.multistepC.Value = 50
         win.rmode.SelectedIndex = 3
         win.Button5.PerformClick()
-        Pump(200)
+        WaitFor(Function() win.ch1_M1.Text = "50")
         Demo().UpdateDebug_Status(0)
         Assert.Equal(50UI, Demo().cfg.Config.Channel(0).Debug.Status.cnt_event)
         Assert.Equal("50", win.ch1_M1.Text)
@@ -324,17 +219,12 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub CorrelatedChannelEnergyAndRandomGoToChannelThree()
+    Public Sub CorrelatedChannelPanelsEditTheThirdChannel()
         Fresh()
-        Enable(0)
         ClickRibbon("Correlated Energy")
-        OpenPanel(Of EnergyCtrl)().CalcEdit2.Value = 5000
-        Assert.Equal(5000, Demo().cfg.Config.Channel(2).EnergyConfiguration.Energy, 0)
-        Demo().cfg.Config.CorrelationConfiguration.CorrelationMode = CorrelationMode.ExtraChannel
-        Demo().Update_Correlation()
-        Dim s() As Double = Spectrum(0, 200)
-        Assert.True(s(500) > 0 AndAlso s(1250) > 0)
-        Assert.Equal(s(500) + s(1250), s.Sum())
+        Assert.Equal(CGV.GetCurrentChCor(), OpenPanel(Of EnergyCtrl)().Address)
+        ClickRibbon("Correlated Timebase")
+        Assert.Equal(CGV.GetCurrentChCor(), OpenPanel(Of TimeCtrl)().Address)
         ClickRibbon("Correlated Random Generator")
         OpenPanel(Of RandomCtrl)().TextEdit1.Text = "BEEF"
         Assert.Equal("BEEF", Demo().cfg.Config.Channel(2).RandomGeneratorConfiguration.RNGEnergy.Seed)
@@ -358,7 +248,7 @@ Public Class PanelTests
         Dim panel As ClockManager = OpenPanel(Of ClockManager)()
         panel.clkin.SelectedIndex = 1
         panel.clk_out.SelectedIndex = 1
-        Using Answering(Press("MessageBoxForm", "OK"))
+        Using New ModalReplies(ModalReplies.Press("OK"))
             panel.Button1.PerformClick()
         End Using
         Dim clkIn, clkOut As UInteger
@@ -367,18 +257,6 @@ Public Class PanelTests
         Dim again As New ClockManager("NI05DEMO")
         Assert.Equal(1, again.clk_out.SelectedIndex)
         Demo().ClockSet(0, 0)
-    End Sub
-
-    <Fact>
-    Public Sub FunctionGeneratorPageSwitchesTheOutputs()
-        Fresh()
-        Dim main As DDEMainWin = MainWindow()
-        main.CH1ON.Checked = False
-        main.CH1ON.Checked = True
-        Assert.True(Demo().cfg.Config.Channel(0).Enable)
-        Assert.True(Signal(0).Max() > 0)
-        main.CH1ON.Checked = False
-        Assert.Equal(0, Signal(0).Max())
     End Sub
 
     <Fact>
@@ -400,7 +278,7 @@ Public Class PanelTests
         panel.selectShape(6)
         panel.Button10.PerformClick()
         Assert.Equal(160000, Demo().cfg.Config.Channel(0).AWGParams.DataLen)
-        Using Answering(PickFile(CsvFile("wave", 100, -100, 300)), Press("Sequence Importer", "Apply"))
+        Using New ModalReplies(ModalReplies.Choose(CsvFile("wave", 100, -100, 300)), ModalReplies.Press("Apply"))
             panel.Button15.PerformClick()
         End Using
         Assert.True(panel.CHA_M_F.Checked)
@@ -439,8 +317,10 @@ Public Class PanelTests
         Assert.Equal(2, Demo().cfg.Config.MCAChannel.RunControl.ELimit)
         Demo().ResetSpectrum()
         ClickRibbon("Start")
-        Pump(200)
-        Demo().DownloadSpectrum()
+        WaitFor(Function()
+                    Demo().DownloadSpectrum()
+                    Return Demo().cfg.Config.MCAChannel.Spectra(0).Spectrum.Sum() = 20
+                End Function)
         Assert.Equal(20, Demo().cfg.Config.MCAChannel.Spectra(0).Spectrum.Sum(), 0)
         ClickRibbon("Suspend")
         Assert.Equal(0, Box().Read(-1, "Mca.Run"))

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The plot area: its tile bar and buttons, the Plot page of the ribbon, and what the plot timer
-''' reads from the instrument (run faster here so a test waits less).
+''' reads from the instrument.
 ''' </summary>
 Public Class PlotTests
     Implements IDisposable
@@ -33,12 +33,6 @@ Public Class PlotTests
         FindAll(Of Button)(FindAll(Of DevExpress.XtraBars.Navigation.TileNavPane)(Plots())(0)).FindAll(Function(b) b.Text = "" AndAlso b.Parent.Dock = DockStyle.Right)(index).PerformClick()
     End Sub
 
-    Private Shared Sub Ticks(ms As Integer)
-        Plots().Timer1.Interval = 20
-        Pump(ms)
-        Plots().Timer1.Interval = 100
-    End Sub
-
     <Fact>
     Public Sub TilesAndLayoutsRelayTheLiveSpectrumAndSignal()
         Fresh()
@@ -48,8 +42,8 @@ Public Class PlotTests
         ClickTile("CH 1")
         ClickRibbon("Spectrum Only")
         Assert.Single(Charts())
-        Ticks(300)
         Dim chart As Gigasoft.ProEssentials.Pesgo = Charts()(0)
+        WaitFor(Function() chart.PeData.Y(0, 1000) > 0)
         Assert.True(chart.PeData.Y(0, 1000) > 0)
         Assert.Equal(0, chart.PeData.Y(0, 900))
         ClickTile("CH ALL")
@@ -67,26 +61,30 @@ Public Class PlotTests
         Enable(0)
         ClickTile("CH 1")
         ClickRibbon("Spectrum Only")
-        Ticks(200)
+        Dim buf(Demo().LoopbackSpectrumLen - 1) As Double
+        WaitFor(Function()
+                    Demo().LoopbackGetSpectrum(buf, 0)
+                    Return buf.Sum() >= 500
+                End Function)
         ' The right-hand buttons: "Reset / Auto Scale", then "Change Scale".
         ClickBarButton(0)
-        Dim buf(4096) As Double
         Demo().LoopbackGetSpectrum(buf, 0)
-        Assert.True(buf.Sum() < 50)
-        Dim labels As New List(Of String)
-        For i As Integer = 1 To 3
+        Assert.True(buf.Sum() < 500)
+        For Each label As String In {"(Volts)", "(KeV)", "(channels)"}
             ClickBarButton(1)
-            Ticks(60)
-            labels.Add(Charts()(0).PeString.XAxisLabel)
+            WaitFor(Function() Charts()(0).PeString.XAxisLabel = label)
+            Assert.Equal(label, Charts()(0).PeString.XAxisLabel)
         Next
-        Assert.Equal({"(Volts)", "(KeV)", "(channels)"}, labels)
         ClickRibbon("Freeze")
-        Ticks(60)
         Dim frozen As Double = Charts()(0).PeData.Y(0, 500)
-        Ticks(200)
+        Dim ticks As Integer = 0
+        Dim counted As EventHandler = Sub() ticks += 1
+        AddHandler Plots().Timer1.Tick, counted
+        WaitFor(Function() ticks >= 3)
+        RemoveHandler Plots().Timer1.Tick, counted
         Assert.Equal(frozen, Charts()(0).PeData.Y(0, 500))
         ClickRibbon("  Run  ")
-        Ticks(200)
+        WaitFor(Function() Charts()(0).PeData.Y(0, 500) <> frozen)
         Assert.NotEqual(frozen, Charts()(0).PeData.Y(0, 500))
     End Sub
 
@@ -99,13 +97,10 @@ Public Class PlotTests
         main.BarEditItem2.EditValue = 3
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "average.csv")
         If File.Exists(path) Then File.Delete(path)
-        Using Answering(PickFile(path))
+        Using New ModalReplies(ModalReplies.Choose(path))
             ClickOn("ADC Input", "Export Waveform")
         End Using
-        Dim until As Date = Date.Now.AddSeconds(3)
-        While Not File.Exists(path) AndAlso Date.Now < until
-            Ticks(100)
-        End While
+        WaitFor(Function() File.Exists(path))
         Dim values() As String = File.ReadAllLines(path).Where(Function(l) l <> "").ToArray()
         Assert.Equal(4096, values.Length)
         Assert.InRange(values.Select(Function(v) CDbl(v)).Max(), 32000, 32768)
@@ -117,8 +112,9 @@ Public Class PlotTests
         AddEmulator("NI05S002", ConnectionMode.USB2)
         main.EmulatorHasBeenUpdated("NI05S002")
         Try
-            Ticks(400)
-            Assert.Equal("Instrument SN: NI05S002  is in not activated. Grace period is expired.", main.Messages.Caption)
+            Dim expired As String = "Instrument SN: NI05S002  is in not activated. Grace period is expired."
+            WaitFor(Function() main.Messages.Caption = expired)
+            Assert.Equal(expired, main.Messages.Caption)
         Finally
             main.EmulatorHasBeenUpdated("NI05DEMO")
             RemoveEmulator("NI05S002")

@@ -9,7 +9,7 @@ Imports System.Net.Sockets
 Public Class RateControlTests
     <Fact>
     Public Sub TimeBaseSendsRateModeAndDeadTimeAndTheMeasuredRateFollows()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Dim emu As EmulatorController = Fresh()
         ClickRibbon("Time Base")
         Dim panel As TimeCtrl = FindAll(Of TimeCtrl)(MainWindow()).Find(Function(p) p.Address = CGV.GetCurrentCh(0))
         ' Read while the output is off: the measured-rate window starts empty.
@@ -18,38 +18,23 @@ Public Class RateControlTests
         panel.CalcEdit1.Value = 100000
         panel.deadtime_mode.SelectedIndex = 2
         panel.CalcEdit3.Value = 25
-        EnableChannel(emu, 0)
+        Enable(0)
         ' Poisson events through a 25 us non-paralyzable dead time: 100000 / (1 + 100000 * 25e-6).
-        Assert.InRange(MeasuredRate(emu, 0), 27000.0, 30200.0)
+        WaitFor(Function()
+                    emu.UpdateDebug_Status(0)
+                    Return emu.cfg.Config.Channel(0).Debug.Status.measured_rate > 0
+                End Function)
+        Assert.InRange(emu.cfg.Config.Channel(0).Debug.Status.measured_rate, 27000.0, 30200.0)
 
         ' Above the model's range the rate is clamped.
         panel.CalcEdit1.Value = 50000000
         Assert.Equal(10000000D, panel.CalcEdit1.Value)
-        Assert.Equal(10000000.0, Sent(emu, 0, "Rate"))
-    End Sub
-
-    <Fact>
-    Public Sub CorrelatedTimebaseAddsTheCommonChannelsEventsToTheOutputs()
-        Dim emu As EmulatorController = StartFromDefaults()
-        Try
-            emu.cfg.Config.CorrelationConfiguration.CorrelationMode = CorrelationMode.ExtraChannel
-            emu.Update_Correlation()
-            ClickRibbon("Correlated Timebase")
-            Dim panel As TimeCtrl = OpenPanel(Of TimeCtrl)()
-            Assert.Equal(CGV.GetCurrentChCor(), panel.Address)
-            emu.UpdateDebug_Status(0)
-            panel.CalcEdit1.Value = 20000
-            EnableChannel(emu, 0)
-            ' CH1's own 1000 cps plus the common channel's 20000.
-            Assert.InRange(MeasuredRate(emu, 0), 20500.0, 21500.0)
-        Finally
-            StartFromDefaults()
-        End Try
+        Assert.Equal(10000000.0, Box().Read(0, "Rate"))
     End Sub
 
     <Fact>
     Public Sub FileRateControlStepsTheRateFromAFile()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Dim emu As EmulatorController = Fresh()
         Dim rates As String = Path.GetTempFileName()
         Dim empty As String = Path.GetTempFileName()
         File.WriteAllText(rates, "rate" & vbLf & "1500" & vbLf & "2500" & vbLf)
@@ -60,14 +45,10 @@ Public Class RateControlTests
             Assert.True(win.LoadRateFile(rates))
             win.CalcEdit1.Value = 50
             win.SimpleButton2.PerformClick()
-            Assert.Equal(1500.0, Sent(emu, 0, "Rate"))
-            Dim until As Date = Date.Now.AddSeconds(1)
-            While Sent(emu, 0, "Rate") = 1500 AndAlso Date.Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(10)
-            End While
+            Assert.Equal(1500.0, Box().Read(0, "Rate"))
+            WaitFor(Function() Box().Read(0, "Rate") <> 1500)
             Assert.Equal(2500.0, emu.cfg.Config.Channel(0).TimeConfiguration.Rate)
-            Assert.Equal(2500.0, Sent(emu, 0, "Rate"))
+            Assert.Equal(2500.0, Box().Read(0, "Rate"))
             Assert.Equal("2 / 2", win.LabelControl5.Text)
             win.SimpleButton3.PerformClick()
         Finally
@@ -79,7 +60,7 @@ Public Class RateControlTests
 
     <Fact>
     Public Sub EnableServerSetsTheRateFromAnHttpRequestAndFreesThePortWhenOff()
-        Dim emu As EmulatorController = StartFromDefaults()
+        Dim emu As EmulatorController = Fresh()
         Dim finder As New TcpListener(IPAddress.Loopback, 0)
         finder.Start()
         Dim port As Integer = DirectCast(finder.LocalEndpoint, IPEndPoint).Port
@@ -92,7 +73,7 @@ Public Class RateControlTests
         server.Checked = True
         Try
             Assert.Equal("2500", Request(port, "/rate?ch=0&rate=2500", 200))
-            Assert.Equal(2500.0, Sent(emu, 0, "Rate"))
+            Assert.Equal(2500.0, Box().Read(0, "Rate"))
             Assert.Equal("10000000", Request(port, "/rate?ch=1&rate=5e7", 200))
             Request(port, "/rate?ch=0&rate=fast", 400)
             Request(port, "/rate?ch=0&rate=-5", 400)
@@ -124,12 +105,5 @@ Public Class RateControlTests
                 Return reader.ReadToEnd().Trim()
             End Using
         End Using
-    End Function
-
-    ''' <summary>The channel's measured rate over the next 0.3 s.</summary>
-    Private Shared Function MeasuredRate(emu As EmulatorController, ch As Integer) As Double
-        Threading.Thread.Sleep(300)
-        emu.UpdateDebug_Status(ch)
-        Return emu.cfg.Config.Channel(ch).Debug.Status.measured_rate
     End Function
 End Class

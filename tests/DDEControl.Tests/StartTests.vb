@@ -1,77 +1,3 @@
-''' <summary>
-''' Answers, from a timer, the modal windows the program opens (message boxes, file dialogs, the
-''' About box), in order, as a user would; the texts of the message boxes answered are kept.
-''' </summary>
-Friend NotInheritable Class ModalReplies
-    Implements IDisposable
-    Private ReadOnly replies As New Queue(Of Action(Of Form))
-    Private ReadOnly seen As New HashSet(Of Form)
-    Private WithEvents Timer As New Timer With {.Interval = 50}
-    Public ReadOnly Said As New List(Of String)
-
-    Sub New(ParamArray replies() As Action(Of Form))
-        For Each reply In replies
-            Me.replies.Enqueue(reply)
-        Next
-        Timer.Start()
-    End Sub
-
-    ''' <summary>Replies still waiting for their window.</summary>
-    ReadOnly Property Pending As Integer
-        Get
-            Return replies.Count
-        End Get
-    End Property
-
-    Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
-        For Each f As Form In New ArrayList(Application.OpenForms)
-            If Not f.Modal OrElse Not f.Visible OrElse Not seen.Add(f) Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If text IsNot Nothing Then Said.Add(CStr(text.GetValue(f)))
-            ' Outside the tick, so a window the reply opens is answered by a later tick.
-            Dim reply As Action(Of Form) = If(replies.Count > 0, replies.Dequeue(), Sub(w) w.Close())
-            f.BeginInvoke(reply, f)
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Timer.Dispose()
-    End Sub
-
-    ''' <summary>Clicks the window's button with this caption.</summary>
-    Shared Function Press(caption As String) As Action(Of Form)
-        Return Sub(f) FindAll(Of Button)(f).Find(Function(b) b.Text = caption).PerformClick()
-    End Function
-
-    ''' <summary>Types the path as the file name of a file dialog and confirms it.</summary>
-    Shared Function Choose(path As String) As Action(Of Form)
-        Return Sub(f)
-                   FindAll(Of ComboBox)(f).Find(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   FindAll(Of Button)(f).Find(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-               End Sub
-    End Function
-
-    ''' <summary>Opens the application menu ("File") and clicks its item with this caption.</summary>
-    Shared Sub ClickMenu(caption As String)
-        Dim main As DDEMainWin = MainWindow()
-        FindAll(Of Button)(main).Find(Function(b) b.Text = "File").PerformClick()
-        Dim menu As ContextMenuStrip = GetType(DevExpress.XtraBars.Ribbon.PopupMenuBase).GetField("menu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main.ApplicationMenu1)
-        Dim item As ToolStripItem = menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = caption)
-        menu.Close()
-        item.PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Pumps the window's messages (timers included) until done or about a second has passed.</summary>
-    Shared Sub WaitFor(done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(1)
-        While Not done() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
-End Class
-
 Public Class StartTests
     ''' <summary>J01: the start window controls the DEMO instrument and plots its live loop-back spectrum.</summary>
     <Fact>
@@ -85,6 +11,8 @@ Public Class StartTests
         Next
         Assert.Equal({"CH 1", "CH 2", "CH ALL", "ANALOG INPUT"}, tiles)
 
+        ' The spectrum from now on, with the default settings.
+        Fresh()
         ClickRibbon("Spectrum Only")
         main.SelectPlotEmulator("NI05DEMO", "")
         ClickRibbon("General Settings")
@@ -92,15 +20,15 @@ Public Class StartTests
         general.ToggleSwitch1.IsOn = True
         Try
             Dim plot As Gigasoft.ProEssentials.Pesgo = FindAll(Of Gigasoft.ProEssentials.Pesgo)(main.User2)(0)
-            Dim peak As Integer = 0
-            ModalReplies.WaitFor(Function()
-                                     For i As Integer = 0 To plot.PeData.Points - 1
-                                         If plot.PeData.Y(0, i) > plot.PeData.Y(0, peak) Then peak = i
-                                     Next
-                                     Return plot.PeData.Y(0, peak) > 0
-                                 End Function)
             ' Bins of 4 LSB: the pulses of the default energy land at its bin.
             Dim energy As Double = FindEmulatorBySN("NI05DEMO").cfg.Config.Channel(0).EnergyConfiguration.Energy
+            Dim peak As Integer = 0
+            WaitFor(Function()
+                        For i As Integer = 0 To plot.PeData.Points - 1
+                            If plot.PeData.Y(0, i) > plot.PeData.Y(0, peak) Then peak = i
+                        Next
+                        Return plot.PeData.Y(0, peak) > 0 AndAlso Math.Abs(plot.PeData.X(0, peak) - energy) <= 8
+                    End Function)
             Assert.True(plot.PeData.Y(0, peak) > 0, "no live spectrum")
             Assert.InRange(plot.PeData.X(0, peak), energy - 8, energy + 8)
         Finally
@@ -112,13 +40,12 @@ Public Class StartTests
     <Fact>
     Public Sub AboutShowsVersionAndCredits()
         Dim ver As String = Nothing, credits As String = Nothing
-        Using replies As New ModalReplies(Sub(f)
-                                              Dim about As splash = DirectCast(f, splash)
-                                              ver = If(about.ver.Visible, about.ver.Text, Nothing)
-                                              credits = about.credits.Text
-                                              about.Button1.PerformClick()
-                                          End Sub)
-            ModalReplies.ClickMenu("About")
+        Using replies As New ModalReplies(ModalReplies.On(Of splash)(Sub(about)
+                                                                         If about.ver.Visible Then ver = about.ver.Text
+                                                                         credits = about.credits.Text
+                                                                         about.Button1.PerformClick()
+                                                                     End Sub))
+            ClickMenu("About")
             Assert.Equal(0, replies.Pending)
         End Using
         Assert.StartsWith("Software version: ", ver)

@@ -39,10 +39,14 @@ public class DriverHelperTests
 
         string expected = Environment.OSVersion.Version.Major < 10 ? "Win7/dp-chooser.exe"
             : Environment.Is64BitOperatingSystem ? "x64/dpinst-amd64.exe" : "i386/dpinst-x86.exe";
-        // The helper does not wait for the installer, so its record comes a little later.
-        for (int i = 0; i < 100 && !File.Exists(log); i++) Thread.Sleep(100);
-        Thread.Sleep(200);
-        Assert.Equal(expected, File.ReadAllText(log).Trim());
+        // The helper does not wait for the installer, so its record, a whole line, comes a little later.
+        string record = "";
+        for (int i = 0; i < 100 && !record.EndsWith(Environment.NewLine); i++)
+        {
+            Thread.Sleep(100);
+            if (File.Exists(log)) record = File.ReadAllText(log);
+        }
+        Assert.Equal(expected, record.Trim());
         File.Delete(log);
     }
 }

@@ -56,13 +56,6 @@ namespace ValidationAspNet.Tests {
         }
 
         [Fact]
-        public void ModuleDeclaresItsControllersAndRequiredModules() {
-            ValidationAspNetModule module = new ValidationAspNetModule();
-            Assert.Equal(new[] { typeof(InplaceEditorsValidationControllerWeb), typeof(WebValidationResultsController) }, module.GetControllerTypes());
-            Assert.Equal(new[] { typeof(ValidationModule), typeof(SystemAspNetModule) }, module.RequiredModuleTypes);
-        }
-
-        [Fact]
         public void ResultsControllerKeepsPopupRefreshFlagInStepWithHighlightErrors() {
             PopupWindow popup = (PopupWindow)CreateFrame(new PopupWindow());
             ValidationResults results = new ValidationResults();

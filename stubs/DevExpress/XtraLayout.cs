@@ -1,6 +1,6 @@
 // Stand-in for the DevExpress.XtraLayout library (layout control, items, groups), written from the calls the DDE
-// Control program (001_DDEControl/src) makes. The controls keep their own designer bounds; the layout control draws
-// each item's caption (Text) in the item's text area, left of its control.
+// Control program (001_DDEControl/src) makes. The controls keep their own designer (auto-scaled) bounds, but reach to
+// the control's right indent; the layout control draws each item's caption (Text) left of its control, on its rows.
 using System.Collections.ObjectModel;
 using System.ComponentModel;
 using System.Drawing;
@@ -14,8 +14,10 @@ namespace DevExpress.XtraLayout
 
     public class BaseLayoutItem : Component, ISupportInitialize
     {
+        string text;
         public string Name { get; set; }
-        public string Text { get; set; }
+        // The program renames a caption at run time (MCASettings2's "Target Value"): its layout control redraws.
+        public string Text { get { return text; } set { text = value; (this as LayoutControlItem)?.Control?.Parent?.Invalidate(); } }
         public string CustomizationFormText { get; set; }
         public bool TextVisible { get; set; } = true;
         public Point Location { get; set; }
@@ -64,6 +66,26 @@ namespace DevExpress.XtraLayout
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }
 
+        protected override void OnLayout(LayoutEventArgs e)
+        {
+            if (root != null) Stretch(root);
+            base.OnLayout(e);
+        }
+
+        // Items fill the control's width: each field, unless its size is fixed, ends at the right indent.
+        void Stretch(LayoutControlGroup group)
+        {
+            // Mono's client area takes in the vertical scroll bar.
+            int width = ClientSize.Width - (VerticalScroll.Visible ? SystemInformation.VerticalScrollBarWidth : 0);
+            foreach (var item in group.Items)
+            {
+                if (item is LayoutControlGroup) { Stretch((LayoutControlGroup)item); continue; }
+                var c = (item as LayoutControlItem)?.Control;
+                if (c != null && ((LayoutControlItem)item).SizeConstraintsType != SizeConstraintsType.Custom)
+                    c.Width = System.Math.Max(Indent, width - Indent - c.Left + AutoScrollPosition.X);
+            }
+        }
+
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
@@ -75,9 +97,10 @@ namespace DevExpress.XtraLayout
             foreach (var item in group.Items)
             {
                 if (item is LayoutControlGroup) { DrawCaptions(g, (LayoutControlGroup)item); continue; }
-                if (!item.TextVisible || string.IsNullOrEmpty(item.Text) || item.TextSize.Width <= 0) continue;
-                var area = new Rectangle(item.Location.X + Indent + AutoScrollPosition.X, item.Location.Y + Indent + AutoScrollPosition.Y,
-                    item.TextSize.Width, item.Size.Height - 4);
+                var c = (item as LayoutControlItem)?.Control;
+                if (!item.TextVisible || string.IsNullOrEmpty(item.Text) || item.TextSize.Width <= 0 || c == null) continue;
+                int left = item.Location.X + Indent + AutoScrollPosition.X;
+                var area = new Rectangle(left, c.Top, c.Left - left, c.Height);
                 TextRenderer.DrawText(g, item.Text, Font, area, ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.Left);
             }
         }

@@ -185,8 +185,8 @@ namespace Gigasoft.ProEssentials
         /// <summary>Redraws the chart from its current data and settings.</summary>
         public void ReinitializeResetImage() { chart.Invalidate(); }
 
-        /// <summary>The chart shows the full data range at all times, so there is no zoom to undo.</summary>
-        public void UndoZoom() { chart.Invalidate(); }
+        /// <summary>Ends a zoom made by a mouse drag: the chart shows the whole data again.</summary>
+        public void UndoZoom() { chart.zoom = null; chart.Invalidate(); }
     }
 
     public class PeSpecialProperties

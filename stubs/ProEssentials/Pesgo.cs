@@ -1,8 +1,9 @@
 // Stand-in for the ProEssentials chart library (Gigasoft.ProEssentials.Pesgo and Api), written from
 // the program's calls. Pesgo is a UserControl that draws the data it is given as an x/y line chart:
 // titles, axis labels, autoscaled axes (or a manual Y maximum, or a log Y axis), one line per
-// subset in its colour, a legend from the subset labels. Api.PEvsetW appends points to a chart
-// found by its handle, as a rolling window.
+// subset in its colour, a legend from the subset labels. A mouse drag over the plot zooms as
+// PeUserInterface.Allow.Zooming says (x, or x and y) until PeFunction.UndoZoom. Api.PEvsetW appends
+// points to a chart found by its handle, as a rolling window.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -16,6 +17,14 @@ namespace Gigasoft.ProEssentials
     {
         private static readonly Dictionary<IntPtr, Pesgo> charts = new Dictionary<IntPtr, Pesgo>();
         private static int lastHandle;
+
+        // The zoom: the range a drag picked ({xmin, xmax} or {xmin, xmax, ymin, ymax}; null: the whole
+        // data), the range and plot area drawn last, and the drag under way.
+        internal double[] zoom;
+        private double[] shown = new double[4];
+        private Rectangle shownPlot;
+        private Point dragFrom, dragTo;
+        private bool dragging;
 
         private static readonly Color[] defaultColors =
         {
@@ -114,6 +123,11 @@ namespace Gigasoft.ProEssentials
                 else if (max > 0) ymax = Math.Log10(max);
                 if (ymin >= ymax) ymin = ymax - 1;
             }
+            if (zoom != null)
+            {
+                xmin = zoom[0]; xmax = zoom[1];
+                if (zoom.Length > 2) { ymin = zoom[2]; ymax = zoom[3]; }
+            }
 
             using (var bold = new Font(Font, FontStyle.Bold))
             using (var text = new SolidBrush(ForeColor))
@@ -144,6 +158,8 @@ namespace Gigasoft.ProEssentials
                 int bottom = lineH + 6 + (string.IsNullOrEmpty(PeString.XAxisLabel) ? 0 : lineH + 2) + (legend.Count > 0 ? lineH + 4 : 0);
                 var plot = new Rectangle(left, top + lineH / 2, Width - left - 24, Height - bottom - top - lineH / 2);
                 if (plot.Width < 10 || plot.Height < 10) return;
+                shown = new[] { xmin, xmax, ymin, ymax };
+                shownPlot = plot;
 
                 Func<double, float> px = v => (float)Math.Max(-1e5, Math.Min(1e5, plot.Left + (v - xmin) / (xmax - xmin) * plot.Width));
                 Func<double, float> py = v => (float)Math.Max(-1e5, Math.Min(1e5, plot.Bottom - (v - ymin) / (ymax - ymin) * plot.Height));
@@ -205,7 +221,52 @@ namespace Gigasoft.ProEssentials
                         }
                     }
                 g.ResetClip();
+                if (dragging) g.DrawRectangle(axisPen, Frame());
             }
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            base.OnMouseDown(e);
+            dragging = e.Button == MouseButtons.Left && PeUserInterface.Allow.Zooming != AllowZooming.None && shownPlot.Contains(e.Location);
+            dragFrom = dragTo = e.Location;
+        }
+
+        protected override void OnMouseMove(MouseEventArgs e)
+        {
+            base.OnMouseMove(e);
+            if (!dragging) return;
+            dragTo = e.Location;
+            Invalidate();
+        }
+
+        /// <summary>Ends a drag: the chart shows the dragged range of x (Horizontal), or of x and y
+        /// (HorzAndVert), until PeFunction.UndoZoom.</summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (!dragging) return;
+            dragging = false;
+            dragTo = e.Location;
+            Rectangle r = Frame();
+            if (r.Width > 2 && r.Height > 2)
+            {
+                Func<int, double> dx = v => shown[0] + (v - shownPlot.Left) * (shown[1] - shown[0]) / shownPlot.Width;
+                Func<int, double> dy = v => shown[2] + (shownPlot.Bottom - v) * (shown[3] - shown[2]) / shownPlot.Height;
+                zoom = PeUserInterface.Allow.Zooming == AllowZooming.Horizontal
+                    ? new[] { dx(r.Left), dx(r.Right) }
+                    : new[] { dx(r.Left), dx(r.Right), dy(r.Bottom), dy(r.Top) };
+            }
+            Invalidate();
+        }
+
+        /// <summary>The dragged rectangle within the plot; a horizontal zoom takes the plot's height.</summary>
+        private Rectangle Frame()
+        {
+            var r = Rectangle.FromLTRB(Math.Min(dragFrom.X, dragTo.X), Math.Min(dragFrom.Y, dragTo.Y),
+                                       Math.Max(dragFrom.X, dragTo.X), Math.Max(dragFrom.Y, dragTo.Y));
+            if (PeUserInterface.Allow.Zooming == AllowZooming.Horizontal) { r.Y = shownPlot.Top; r.Height = shownPlot.Height; }
+            return Rectangle.Intersect(r, shownPlot);
         }
 
         private static double AxisValue(double v, bool log)

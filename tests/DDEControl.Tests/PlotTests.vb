@@ -90,6 +90,60 @@ Public Class PlotTests
         Assert.NotEqual(frozen, Charts()(0).PeData.Y(0, 500))
     End Sub
 
+    ''' <summary>What the chart shows, as it last drew it: x from, x to, y from, y to.</summary>
+    Private Shared Function Shown(chart As Gigasoft.ProEssentials.Pesgo) As Double()
+        Return GetType(Gigasoft.ProEssentials.Pesgo).GetField("shown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(chart)
+    End Function
+
+    ''' <summary>Pumps the window until what the chart shows holds, or about 5 s have passed.</summary>
+    Private Shared Function Shows(chart As Gigasoft.ProEssentials.Pesgo, holds As Func(Of Double(), Boolean)) As Boolean
+        Dim until As Date = Date.Now.AddSeconds(5)
+        While Not holds(Shown(chart)) AndAlso Date.Now < until
+            Pump(10)
+        End While
+        Return holds(Shown(chart))
+    End Function
+
+    ''' <summary>A user's drag with the left button over the chart, from 2/5 to 3/5 of its width and height.</summary>
+    Private Shared Sub Drag(chart As Gigasoft.ProEssentials.Pesgo)
+        Dim events() As String = {"OnMouseDown", "OnMouseMove", "OnMouseUp"}
+        Dim fifths() As Integer = {2, 3, 3}
+        For i As Integer = 0 To 2
+            GetType(Control).GetMethod(events(i), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chart,
+                {New MouseEventArgs(MouseButtons.Left, 1, chart.Width * fifths(i) \ 5, chart.Height * fifths(i) \ 5, 0)})
+        Next
+    End Sub
+
+    ''' <summary>Zoom Tools: the zoom button turns the charts' zoom from x alone to x and y ("Area") and back
+    ''' ("Horizontal"); a drag over a chart zooms so, and "1:1 Fit" shows the whole data again.</summary>
+    <Fact>
+    Public Sub DragZoomsAsTheZoomModeSaysAndFitShowsTheWholeData()
+        Fresh()
+        Enable(0)
+        ClickTile("CH 1")
+        ClickRibbon("Spectrum Only")
+        Ticks(200)
+        ClickRibbon("Freeze")
+        Ticks(100)
+        Dim chart As Gigasoft.ProEssentials.Pesgo = Charts()(0)
+        Dim whole() As Double = Shown(chart).Clone()
+        Dim narrower As Func(Of Double(), Integer, Boolean) = Function(s, i) s(i + 1) - s(i) < (whole(i + 1) - whole(i)) / 2
+        Try
+            ClickRibbon("Horizontal")
+            Drag(chart)
+            Assert.True(Shows(chart, Function(s) narrower(s, 0) AndAlso narrower(s, 2)))
+            ClickRibbon("1:1 Fit")
+            Assert.True(Shows(chart, Function(s) s.SequenceEqual(whole)))
+            ClickRibbon("   Area   ")
+            Drag(chart)
+            Assert.True(Shows(chart, Function(s) narrower(s, 0) AndAlso s.Skip(2).SequenceEqual(whole.Skip(2))))
+            ClickRibbon("1:1 Fit")
+            Assert.True(Shows(chart, Function(s) s.SequenceEqual(whole)))
+        Finally
+            ClickRibbon("  Run  ")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ExportWaveformWritesTheAverageOfTheAnalogInput()
         Fresh()

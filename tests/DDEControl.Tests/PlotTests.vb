@@ -93,12 +93,9 @@ Public Class PlotTests
         Return GetType(Gigasoft.ProEssentials.Pesgo).GetField("shown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(chart)
     End Function
 
-    ''' <summary>Pumps the window until what the chart shows holds, or about 5 s have passed.</summary>
+    ''' <summary>Whether what the chart shows holds, once it does or a few seconds have passed.</summary>
     Private Shared Function Shows(chart As Gigasoft.ProEssentials.Pesgo, holds As Func(Of Double(), Boolean)) As Boolean
-        Dim until As Date = Date.Now.AddSeconds(5)
-        While Not holds(Shown(chart)) AndAlso Date.Now < until
-            Pump(10)
-        End While
+        WaitFor(Function() holds(Shown(chart)))
         Return holds(Shown(chart))
     End Function
 
@@ -120,10 +117,10 @@ Public Class PlotTests
         Enable(0)
         ClickTile("CH 1")
         ClickRibbon("Spectrum Only")
-        Ticks(200)
-        ClickRibbon("Freeze")
-        Ticks(100)
         Dim chart As Gigasoft.ProEssentials.Pesgo = Charts()(0)
+        WaitFor(Function() chart.PeData.Y(0, 500) > 0)
+        ClickRibbon("Freeze")
+        chart.Refresh()
         Dim whole() As Double = Shown(chart).Clone()
         Dim narrower As Func(Of Double(), Integer, Boolean) = Function(s, i) s(i + 1) - s(i) < (whole(i + 1) - whole(i)) / 2
         Try

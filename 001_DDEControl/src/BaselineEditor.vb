@@ -12,6 +12,7 @@ Public Class BaselineEditor
     Public newBlk As BaselineNodes = Nothing
     Private cPath As String = ""
     Private address As String = ""
+    Private PreventUpdate As Boolean = False
 
     Private Sub DisegnaGrafico(ByRef grafico As Gigasoft.ProEssentials.Pesgo, ByVal Gtyle As Gigasoft.ProEssentials.Enums.SGraphPlottingMethod)
         grafico.PeUserInterface.Scrollbar.MouseDraggingX = True
@@ -315,6 +316,9 @@ Public Class BaselineEditor
     End Sub
 
     Private Sub DGW_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGW.CellValueChanged
+        ' The clamped values written below raise this event again.
+        If PreventUpdate = True Then Exit Sub
+        PreventUpdate = True
         Try
 
             Dim SerialNumber As String
@@ -340,6 +344,7 @@ Public Class BaselineEditor
         Catch ex As Exception
 
         End Try
+        PreventUpdate = False
         CalcolaBaseline()
     End Sub
 

@@ -22,7 +22,7 @@ Friend Module Globals
     ''' channel part (an instrument-level panel, or "connection") gives the whole string and CH 0.
     ''' </summary>
     Public Sub GetSNandCHFromAddressString(address As String, ByRef SN As String, ByRef CH As Integer)
-        Dim parts() As String = If(address, "").Split(New String() {"\\"}, StringSplitOptions.None)
+        Dim parts() As String = (address & "").Split(New String() {"\\"}, StringSplitOptions.None)
         SN = parts(0)
         CH = 0
         If parts.Length > 1 AndAlso parts(1).StartsWith("CH") Then Integer.TryParse(parts(1).Substring(2), CH)
@@ -33,9 +33,11 @@ Friend Module Globals
     ''' "DEMO") gives ConnectionMode.Invalid.
     ''' </summary>
     Public Sub GetSNandBUSromAddressString(address As String, ByRef SN As String, ByRef bus As ConnectionMode)
-        Dim parts() As String = If(address, "").Split(New String() {"\\"}, StringSplitOptions.None)
+        Dim parts() As String = (address & "").Split(New String() {"\\"}, StringSplitOptions.None)
+        Dim busName As String = ""
         SN = parts(parts.Length - 1)
-        Select Case If(parts.Length > 1, parts(0), "")
+        If parts.Length > 1 Then busName = parts(0)
+        Select Case busName
             Case "USB2" : bus = ConnectionMode.USB2
             Case "USB3" : bus = ConnectionMode.USB3
             Case "Ethernet" : bus = ConnectionMode.Ethernet
@@ -51,7 +53,7 @@ Friend Module Globals
         If Not IsNothing(FindEmulatorBySN(SN)) Then Return
         Dim device As Instrument.Device = Instrument.Device.Open(SN)
         If IsNothing(device) Then Return
-        Emulator.Add(New EmulatorController(device, bus))
+        Emulator.Add(New EmulatorController(device))
     End Sub
 
     Public Sub RemoveEmulator(SN As String)
@@ -122,11 +124,12 @@ Friend Module Globals
     ''' </summary>
     Public Sub ProcessSpectra(src As Spectrum, ByRef dst As Spectrum, scale As Double, offset As Integer, interpolate As Boolean, adjustPeak As Boolean)
         If scale <= 0 Then scale = 1
-        Dim n As Integer = If(IsNothing(src.E), 0, Math.Min(src.length, src.E.Length))
+        Dim n As Integer = 0
+        If Not IsNothing(src.E) Then n = Math.Min(src.length, src.E.Length)
         For i As Integer = 0 To dst.E.Length - 1
             Dim p As Double = (i - offset) / scale
             Dim j As Integer = CInt(Math.Floor(p))
-            If j < 0 OrElse j >= n Then
+            If j < 0 Or j >= n Then
                 dst.E(i) = 0
             ElseIf interpolate AndAlso j + 1 < n Then
                 dst.E(i) = src.E(j) + (src.E(j + 1) - src.E(j)) * (p - j)
@@ -209,7 +212,8 @@ Friend Module Globals
                     ReDim .Traces(i).Points(4095)
                     .MonitorCfg.Trace(i).Gain = 1
                     .MonitorCfg.Trace(i).Visible = True
-                    .MonitorCfg.Trace(i).Type = If(i < 2, traceType.ANALOG, traceType.DIGITAL)
+                    .MonitorCfg.Trace(i).Type = traceType.DIGITAL
+                    If i < 2 Then .MonitorCfg.Trace(i).Type = traceType.ANALOG
                 Next
                 .MonitorCfg.Trace(1).Id = 1
                 .MonitorCfg.Trace(3).Id = 1
@@ -253,6 +257,10 @@ Friend Module Globals
             c.TransientResetConfig.riseTime = 0.1
             c.AWGParams.ClockPerStep = 1
             c.AWGParams.Gain = 1
+            ' 1 kHz into 1 MΩ (load 1, "M" of the panel's R/k/M).
+            c.AWGParams.Freq = 1000
+            c.AWGParams.load = 1
+            c.AWGParams.ARS = 2
             c.Debug.RunPause = True
             c.Debug.TargetCount = 1
             c.Debug.TargetTime = 5
@@ -273,14 +281,12 @@ Friend Module Globals
     ''' </summary>
     Public Class EmulatorController
         Public cfg As New EmulatorConfig
-        Public ReadOnly Bus As ConnectionMode
         Private ReadOnly Device As Instrument.Device
         ''' <summary>Instrument-wide settings go to channel -1 of the instrument.</summary>
         Private Const Instr As Integer = -1
 
-        Public Sub New(device As Instrument.Device, bus As ConnectionMode)
+        Public Sub New(device As Instrument.Device)
             Me.Device = device
-            Me.Bus = bus
             cfg.Config.SerialNumber = device.Serial
             cfg.Config.InstrumentVersion = [Enum].Parse(GetType(InstrumentVersion), device.Model)
             cfg.Config.NChannels = device.Channels
@@ -300,11 +306,16 @@ Friend Module Globals
         End Sub
 
         Private Sub Send(ch As Integer, name As String, value As Boolean)
-            Device.Write(ch, name, If(value, 1, 0))
+            If value Then
+                Device.Write(ch, name, 1)
+            Else
+                Device.Write(ch, name, 0)
+            End If
         End Sub
 
         Private Sub SendArray(ch As Integer, name As String, values As IEnumerable(Of Double))
-            Device.WriteArray(ch, name, If(IsNothing(values), New Double() {}, values.ToArray()))
+            If IsNothing(values) Then values = New Double() {}
+            Device.WriteArray(ch, name, values.ToArray())
         End Sub
 
         Public Sub Update_All()
@@ -385,14 +396,20 @@ Friend Module Globals
                 ReDim processed.E(loaded.length - 1)
                 ProcessSpectra(loaded, processed, loaded.scale, loaded.offset, loaded.interpole, loaded.adjpeek)
                 SendArray(ch, "EnergySpectrum", processed.E)
+            ElseIf loaded.isValid Then
+                SendArray(ch, "EnergySpectrum", loaded.E)
             Else
-                SendArray(ch, "EnergySpectrum", If(loaded.isValid, loaded.E, Nothing))
+                SendArray(ch, "EnergySpectrum", Nothing)
             End If
         End Sub
 
         Public Sub Update_Energy_Sequence(ch As Integer)
             Dim sequence As Sequence = cfg.Config.Channel(ch).EnergyConfiguration.LoadedSequence
-            SendArray(ch, "EnergySequence", If(sequence.isValid, sequence.P.Take(sequence.length), Nothing))
+            If sequence.isValid Then
+                SendArray(ch, "EnergySequence", sequence.P.Take(sequence.length))
+            Else
+                SendArray(ch, "EnergySequence", Nothing)
+            End If
         End Sub
 
         ''' <summary>Time base: mode, rate, pile-up limit, dead time and the time sequence (us).</summary>
@@ -403,7 +420,11 @@ Friend Module Globals
                 Send(ch, "PileupLimit", .PileupLimit)
                 Send(ch, "DeadtimeMode", .DeadtimeMode)
                 Send(ch, "Deadtime", .Deatime)
-                SendArray(ch, "TimeSequence", If(.LoadedSequence.isValid, .LoadedSequence.P, Nothing))
+                If .LoadedSequence.isValid Then
+                    SendArray(ch, "TimeSequence", .LoadedSequence.P)
+                Else
+                    SendArray(ch, "TimeSequence", Nothing)
+                End If
             End With
         End Sub
 
@@ -424,7 +445,11 @@ Friend Module Globals
         Public Sub Update_Shape_Custom(ch As Integer)
             Dim shapes() As CustomShape = cfg.Config.Channel(ch).ShapeConfiguration.CustomShape
             For i As Integer = 0 To shapes.Length - 1
-                SendArray(ch, "CustomShape" & i, If(shapes(i).isValid, shapes(i).points, Nothing))
+                If shapes(i).isValid Then
+                    SendArray(ch, "CustomShape" & i, shapes(i).points)
+                Else
+                    SendArray(ch, "CustomShape" & i, Nothing)
+                End If
             Next
             SendArray(ch, "CustomProbability", shapes.Select(Function(s) s.Probability))
         End Sub
@@ -432,12 +457,12 @@ Friend Module Globals
         ''' <summary>Noise amplitudes (0 when switched off) and the interference timing.</summary>
         Public Sub Update_Noise(ch As Integer)
             With cfg.Config.Channel(ch).NoiseConfiguration
-                Send(ch, "White", If(.WhiteNoise.Enable, .WhiteNoise.Amplitude, 0))
-                Send(ch, "Random", If(.RandomNoise.Enable, .RandomNoise.Amplitude, 0))
-                Send(ch, "Flicker", If(.FlikerNoise.Enable, .FlikerNoise.Amplitude, 0))
+                Send(ch, "White", Amplitude(.WhiteNoise.Enable, .WhiteNoise.Amplitude))
+                Send(ch, "Random", Amplitude(.RandomNoise.Enable, .RandomNoise.Amplitude))
+                Send(ch, "Flicker", Amplitude(.FlikerNoise.Enable, .FlikerNoise.Amplitude))
                 Send(ch, "FlickerFreq", .FlikerNoise.param1)
-                Send(ch, "Walk", If(.RandomWalk.Enable, .RandomWalk.Amplitude, 0))
-                Send(ch, "Shot", If(.ShotNoise.Enable, .ShotNoise.Amplitude, 0))
+                Send(ch, "Walk", Amplitude(.RandomWalk.Enable, .RandomWalk.Amplitude))
+                Send(ch, "Shot", Amplitude(.ShotNoise.Enable, .ShotNoise.Amplitude))
                 Send(ch, "ShotProbability", .ShotNoise.param1)
                 Send(ch, "Interference.On", .Interference.Enable)
                 Send(ch, "Interference.Random", .Interference.TimeDistribution = InterferenceDistribution.Random)
@@ -446,9 +471,18 @@ Friend Module Globals
             End With
         End Sub
 
+        Private Shared Function Amplitude(enable As Boolean, value As Double) As Double
+            If enable Then Return value
+            Return 0
+        End Function
+
         Public Sub Update_Noise_Interference(ch As Integer)
             Dim wave As Sequence = cfg.Config.Channel(ch).NoiseConfiguration.Interference.LoadedInterference
-            SendArray(ch, "Interference", If(wave.isValid, wave.P, Nothing))
+            If wave.isValid Then
+                SendArray(ch, "Interference", wave.P)
+            Else
+                SendArray(ch, "Interference", Nothing)
+            End If
         End Sub
 
         Public Sub Update_Baseline(ch As Integer)
@@ -465,7 +499,11 @@ Friend Module Globals
         Public Sub Update_BaselinePoints(ch As Integer)
             Update_Baseline(ch)
             Dim nodes() As BaselineNode = cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes.f
-            SendArray(ch, "BaselineNodes", If(IsNothing(nodes), Nothing, nodes.Select(Function(n) CDbl(n.Y))))
+            If IsNothing(nodes) Then
+                SendArray(ch, "BaselineNodes", Nothing)
+            Else
+                SendArray(ch, "BaselineNodes", nodes.Select(Function(n) CDbl(n.Y)))
+            End If
         End Sub
 
         ''' <summary>
@@ -477,7 +515,7 @@ Friend Module Globals
                 Dim generators() As RandomGeneratorElement = { .RNGEnergy, .RNGTime, .RNGMultishape, .RNGNoise, .RNGFliker}
                 For i As Integer = 0 To generators.Length - 1
                     Dim seed As ULong
-                    ULong.TryParse(If(generators(i).Seed, ""), Globalization.NumberStyles.HexNumber, Globalization.CultureInfo.InvariantCulture, seed)
+                    ULong.TryParse(generators(i).Seed, Globalization.NumberStyles.HexNumber, Globalization.CultureInfo.InvariantCulture, seed)
                     Device.Seed(ch, i, .GlobalRNGEnable AndAlso generators(i).Enable, seed)
                 Next
             End With
@@ -549,7 +587,7 @@ Friend Module Globals
                 With cfg.Config.Channel(ch).AWGParams
                     Send(ch, "AWG.Mode", .AVG_MODE)
                     Send(ch, "AWG.ClockPerStep", .ClockPerStep)
-                    If .AVG_MODE = AVGMODE.DC OrElse IsNothing(.Data) Then
+                    If .AVG_MODE = AVGMODE.DC Or IsNothing(.Data) Then
                         SendArray(ch, "AWG", Nothing)
                     Else
                         SendArray(ch, "AWG", .Data.Take(Math.Min(.DataLen, .Data.Length)).Select(Function(v) CDbl(v)))

@@ -83,14 +83,16 @@ Namespace Bend.Util
             End If
             Dim rate As Double
             If Double.TryParse(request.QueryString("rate"), NumberStyles.Float, CultureInfo.InvariantCulture, rate) = False _
-                OrElse Double.IsNaN(rate) OrElse Double.IsInfinity(rate) OrElse rate < 0 Then
+                Or Double.IsNaN(rate) Or Double.IsInfinity(rate) Or rate < 0 Then
                 status = 400
                 Return "Invalid rate"
             End If
 
             SyncLock UpdateLock
                 Dim emu As EmulatorController = FindEmulatorBySN(CGV.GetCurrentEmulator)
-                If IsNothing(emu) OrElse CH < 0 OrElse CH >= emu.cfg.Config.NChannels Then
+                Dim channels As Integer = 0
+                If Not IsNothing(emu) Then channels = emu.cfg.Config.NChannels
+                If CH < 0 Or CH >= channels Then
                     status = 404
                     Return "Unknown channel"
                 End If

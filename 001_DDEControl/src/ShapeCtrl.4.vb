@@ -48,7 +48,13 @@ Partial Public Class ShapeCtrl
                 selShape.FrindlyName = IO.Path.GetFileNameWithoutExtension(Filename)
                 selShape.points = newsample
                 FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id) = selShape
-                FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).Probability = {Prob0, Prob1, Prob2, Prob3}(id).Value
+                Dim prob As DevExpress.XtraEditors.CalcEdit = Prob0
+                Select Case id
+                    Case 1 : prob = Prob1
+                    Case 2 : prob = Prob2
+                    Case 3 : prob = Prob3
+                End Select
+                FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).Probability = prob.Value
                 replot()
                 ' The new shape is pushed to the emulator right after it is stored.
                 FindEmulatorBySN(SN).Update_Shape_Custom(CH)

@@ -35,10 +35,9 @@ Public Class ShapeEditor
         selShape = shape
         ' The array is shared with the caller's copy of the shape, so it is edited as a copy; a
         ' shape without the parameters of its kind starts from the defaults.
-        If shape.Paramets Is Nothing OrElse shape.Paramets.Length <> DefaultParams(shape.CustomShapeMode).Length Then
-            selShape.Paramets = DefaultParams(shape.CustomShapeMode)
-        Else
-            selShape.Paramets = CType(shape.Paramets.Clone(), DTt_param())
+        selShape.Paramets = DefaultParams(shape.CustomShapeMode)
+        If Not IsNothing(shape.Paramets) Then
+            If shape.Paramets.Length = selShape.Paramets.Length Then selShape.Paramets = CType(shape.Paramets.Clone(), DTt_param())
         End If
         ShowShape()
     End Sub
@@ -114,7 +113,13 @@ Public Class ShapeEditor
         PreventUpdate = True
         DGW1.Rows.Clear()
         For Each p As DTt_param In selShape.Paramets
-            Dim r As Integer = DGW1.Rows.Add(p.Label, p.dVal, p.Filed1.Label, If(p.Filed2.isVisible, CObj(Math.Round(p.cVal, 3)), ""), If(p.Filed2.isVisible, p.Filed2.Label, ""))
+            Dim converted As Object = ""
+            Dim unit As String = ""
+            If p.Filed2.isVisible Then
+                converted = Math.Round(p.cVal, 3)
+                unit = p.Filed2.Label
+            End If
+            Dim r As Integer = DGW1.Rows.Add(p.Label, p.dVal, p.Filed1.Label, converted, unit)
             DGW1.Rows(r).Cells("ParamConverted").ReadOnly = Not p.Filed2.isVisible
         Next
         PreventUpdate = keep
@@ -132,9 +137,9 @@ Public Class ShapeEditor
         For i As Integer = 0 To n - 1
             Select Case selShape.CustomShapeMode
                 Case CustomShapeMode.Delta
-                    points(i) = If(i = 0, 1, 0)
+                    If i = 0 Then points(i) = 1
                 Case CustomShapeMode.Pulse
-                    points(i) = If(i < p(0).dVal, 1, 0)
+                    If i < p(0).dVal Then points(i) = 1
                 Case CustomShapeMode.ShapedExponential
                     points(i) = (1 - Math.Exp(-i / p(0).dVal)) * Math.Exp(-i / p(1).dVal)
                 Case CustomShapeMode.DoubleExponential
@@ -217,7 +222,8 @@ Public Class ShapeEditor
         End If
         If p.CV = ConversionMode.SAMPLEtoTIME Then typed = Math.Round(typed)
         p.dVal = Math.Min(Math.Max(typed, p.dMin), p.dMax)
-        p.cVal = If(p.CV = ConversionMode.SAMPLEtoTIME, conv.SampleToT(p.dVal), p.dVal)
+        p.cVal = p.dVal
+        If p.CV = ConversionMode.SAMPLEtoTIME Then p.cVal = conv.SampleToT(p.dVal)
         selShape.Paramets(e.RowIndex) = p
 
         PreventUpdate = True

@@ -37,7 +37,8 @@ Public Class SpectrumComposer
         DisegnaGrafico(Pesgo1)
         newSpect = iSpectrum
         currentPath = file
-        ShowPeaks(If(iSpectrum.peaks, New List(Of t_PeakElement)))
+        If IsNothing(iSpectrum.peaks) Then iSpectrum.peaks = New List(Of t_PeakElement)
+        ShowPeaks(iSpectrum.peaks)
     End Sub
 
     ''' <summary>
@@ -55,7 +56,9 @@ Public Class SpectrumComposer
         PreventUpdate = True
         DGW1.Rows.Clear()
         For Each p As t_PeakElement In peaks
-            DGW1.Rows.Add(p.channel, Math.Round(conv.LSBToKeV(p.channel), 3), p.counts, p.enlargeType.ToString, If(p.parametes Is Nothing, 0, p.parametes(0)))
+            Dim width As Double = 0
+            If Not IsNothing(p.parametes) Then width = p.parametes(0)
+            DGW1.Rows.Add(p.channel, Math.Round(conv.LSBToKeV(p.channel), 3), p.counts, p.enlargeType.ToString, width)
         Next
         PreventUpdate = False
         Recalculate()
@@ -78,7 +81,8 @@ Public Class SpectrumComposer
             Dim p As t_PeakElement
             p.channel = CInt(CellValue(row, "PeakChannel"))
             p.counts = CInt(CellValue(row, "PeakCounts"))
-            p.enlargeType = If(row.Cells("PeakEnlarge").Value Is Nothing, EnlargeTypeEnum.Disabled, [Enum].Parse(GetType(EnlargeTypeEnum), row.Cells("PeakEnlarge").Value))
+            p.enlargeType = EnlargeTypeEnum.Disabled
+            If Not IsNothing(row.Cells("PeakEnlarge").Value) Then p.enlargeType = [Enum].Parse(GetType(EnlargeTypeEnum), row.Cells("PeakEnlarge").Value)
             p.parametes = New Double() {CellValue(row, "PeakWidth")}
             peaks.Add(p)
 
@@ -193,12 +197,14 @@ Public Class SpectrumComposer
             For Each line As String In IO.File.ReadAllLines(OpenFileDialog1.FileName)
                 Dim fields() As String = line.Split(","c)
                 Dim channel As Integer
-                If fields.Length < 2 OrElse Not Integer.TryParse(fields(0), channel) Then Continue For
+                If fields.Length < 2 Or Not Integer.TryParse(fields(0), channel) Then Continue For
                 Dim p As t_PeakElement
                 p.channel = channel
                 p.counts = CInt(Val(fields(1)))
-                p.enlargeType = If(fields.Length > 2, [Enum].Parse(GetType(EnlargeTypeEnum), fields(2).Trim), EnlargeTypeEnum.Disabled)
-                p.parametes = New Double() {If(fields.Length > 3, Val(fields(3)), 0)}
+                p.enlargeType = EnlargeTypeEnum.Disabled
+                If fields.Length > 2 Then p.enlargeType = [Enum].Parse(GetType(EnlargeTypeEnum), fields(2).Trim)
+                p.parametes = New Double() {0}
+                If fields.Length > 3 Then p.parametes(0) = Val(fields(3))
                 peaks.Add(p)
             Next
         Catch ex As Exception

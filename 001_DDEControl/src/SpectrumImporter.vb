@@ -94,7 +94,8 @@ Public Class SpectrumImporter
                     If counts.Count > 0 Then
                         FileSpectra.Add(counts.ToArray())
                         Dim id As String = CType(node.ParentNode, Xml.XmlElement).GetAttribute("id")
-                        spectrum_sel.Items.Add(If(id = "", "Spectrum " & FileSpectra.Count, id))
+                        If id = "" Then id = "Spectrum " & FileSpectra.Count
+                        spectrum_sel.Items.Add(id)
                     End If
                 Next
             Catch ex As Exception
@@ -127,7 +128,9 @@ Public Class SpectrumImporter
         ' The list is shown only when the file holds more than one spectrum.
         LabelControl5.Visible = FileSpectra.Count > 1
         spectrum_sel.Visible = FileSpectra.Count > 1
-        spectrum_sel.SelectedIndex = If(LoadedSpectrum.number < FileSpectra.Count, LoadedSpectrum.number, 0)
+        Dim selected As Integer = 0
+        If LoadedSpectrum.number < FileSpectra.Count Then selected = LoadedSpectrum.number
+        spectrum_sel.SelectedIndex = selected
         PreventUpdate = False
         replot()
     End Sub

@@ -120,8 +120,7 @@ Public Class TimeCtrl
         Dim CH As Integer
         GetSNandCHFromAddressString(Address, SN, CH)
         Dim editor As New SequenceImporter
-        ' A cancelled file choice leaves the importer closed, so ShowDialog throws; nothing is
-        ' stored then.
+        ' A cancelled file choice gives Abort: nothing is stored then.
         Try
             If editor.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 FindEmulatorBySN(SN).cfg.Config.Channel(CH).TimeConfiguration.LoadedSequence = editor.Seq

@@ -473,23 +473,9 @@ Public Class WG
                 Convert.ToDouble(W_p_freq.Value), Convert.ToDouble(W_p_phase.Value), Convert.ToDouble(W_p_dc.Value), arr, length, zeroc, timescale)
             CHA_CLKPERSTEP.Value = timescale
         End If
-        If selected_shape = 6 Then
-            ' The NOISE table is 10000 random samples spread over the amplitude around the offset.
-            ' Each sample lasts freqCLK / freq clocks, kept within CHA_CLKPERSTEP's 1 to 10000.
-            ReDim arr(10000)
-            length = 10000
-            Dim noiseAmp As Double = VtoLSB(ADJLoadi(0, Convert.ToDouble(w_p_amp.Value))) / times2
-            Dim noiseOffset As Double = VtoLSB(ADJLoadi(0, Convert.ToDouble(W_p_offset.Value)))
-            Dim noiseRnd As New Random()
-            For k As Integer = 0 To length - 1
-                arr(k) = noiseOffset + noiseAmp * (2 * noiseRnd.NextDouble() - 1)
-            Next
-            timescale = Math.Max(1, Math.Min(10000, Math.Round(CDbl(freqCLK) / Convert.ToDouble(W_p_freq.Value))))
-            CHA_CLKPERSTEP.Value = timescale
-        End If
         If selected_shape = 7 Then
-            ' The DC table is 100 samples, all set to the offset in DAC codes. No calculator runs,
-            ' so timescale stays 0 and is stored as ClockPerStep 0.
+            ' The DC table is 100 samples, all set to the offset in DAC codes. For shapes 6 and 7
+            ' no calculator runs, so timescale stays 0 and is stored as ClockPerStep 0.
             ReDim arr(100)
             length = 100
             For k As Integer = 0 To length - 1

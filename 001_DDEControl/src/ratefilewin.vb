@@ -28,7 +28,8 @@ Public Class ratefilewin
     Public Function LoadRateFile(path As String) As Boolean
         Dim newrates() As Double
         If LoadCsv(path, newrates) = False Then Return False
-        If IsNothing(newrates) OrElse newrates.Length = 0 Then Return False
+        If IsNothing(newrates) Then Return False
+        If newrates.Length = 0 Then Return False
         StopSteps()
         Rates = newrates
         TextEdit1.Text = IO.Path.GetFileName(path)

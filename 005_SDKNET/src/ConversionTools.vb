@@ -30,17 +30,20 @@ Public Class ConversionTools
     Public HV_ChannelCompensationOffset As Double = 0
 
     Private Function VoltsPerLSB(range As ChannelRange, load As Integer) As Double
-        Dim v As Double = If(range = ChannelRange.V10, HalfScaleV10, HalfScaleV2) / HalfScaleLSB
+        Dim v As Double = HalfScaleV2 / HalfScaleLSB
+        If range = ChannelRange.V10 Then v = HalfScaleV10 / HalfScaleLSB
         If load = 1 Then v = v * SourceOhm / (SourceOhm + SourceOhm)
         Return v
     End Function
 
     Private Function Gain() As Double
-        Return If(Range = ChannelRange.V10, HV_ChannelCompensationGain, HS_ChannelCompensationGain)
+        If Range = ChannelRange.V10 Then Return HV_ChannelCompensationGain
+        Return HS_ChannelCompensationGain
     End Function
 
     Private Function Offset() As Double
-        Return If(Range = ChannelRange.V10, HV_ChannelCompensationOffset, HS_ChannelCompensationOffset)
+        If Range = ChannelRange.V10 Then Return HV_ChannelCompensationOffset
+        Return HS_ChannelCompensationOffset
     End Function
 
     Public Function LSBToV(lsb As Double) As Double
@@ -61,14 +64,21 @@ Public Class ConversionTools
         Return Math.Round(v / (HV_ChannelCompensationGain * VoltsPerLSB(ChannelRange.V10, 0)) - HV_ChannelCompensationOffset)
     End Function
 
-    ''' <summary>Through the two calibration points; 1 keV a LSB until a calibration is applied.</summary>
+    ''' <summary>
+    ''' Whether the two calibration points make a scale: 1 keV a LSB until a calibration is applied,
+    ''' and while its two points share a bin or an energy.
+    ''' </summary>
+    Private Function Calibrated() As Boolean
+        Return LSB_KeV_isValid And Points.Point2.LSB <> Points.Point1.LSB And Points.Point2.KeV <> Points.Point1.KeV
+    End Function
+
     Public Function LSBToKeV(lsb As Double) As Double
-        If Not LSB_KeV_isValid OrElse Points.Point2.LSB = Points.Point1.LSB Then Return lsb
+        If Not Calibrated() Then Return lsb
         Return Points.Point1.KeV + (lsb - Points.Point1.LSB) * (Points.Point2.KeV - Points.Point1.KeV) / (Points.Point2.LSB - Points.Point1.LSB)
     End Function
 
     Public Function KeVToLSB(kev As Double) As Double
-        If Not LSB_KeV_isValid OrElse Points.Point2.KeV = Points.Point1.KeV Then Return Math.Round(kev)
+        If Not Calibrated() Then Return Math.Round(kev)
         Return Math.Round(Points.Point1.LSB + (kev - Points.Point1.KeV) * (Points.Point2.LSB - Points.Point1.LSB) / (Points.Point2.KeV - Points.Point1.KeV))
     End Function
 

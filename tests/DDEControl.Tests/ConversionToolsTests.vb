@@ -35,6 +35,9 @@ Public Class ConversionToolsTests
         c.LSB_KeV_isValid = True
         Assert.Equal(381, c.LSBToKeV(3000), 6)
         Assert.Equal(3000, c.KeVToLSB(381), 6)
+        ' Two points in one bin make no scale: both ways fall back to 1 keV a LSB.
+        c.Points.Point2.LSB = 1000
+        Assert.Equal({3000.0, 4000.0}, {c.LSBToKeV(3000), c.KeVToLSB(4000)})
         Assert.Equal(1.0, c.SampleToT(250), 9)
     End Sub
 End Class

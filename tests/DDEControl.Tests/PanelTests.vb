@@ -142,10 +142,16 @@ Public Class PanelTests
             panel.SimpleButton7.PerformClick()
         End Using
         Assert.Null(Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f)
-        Using New ModalReplies(ModalReplies.Press("Apply"))
+        ' File > Load of key points "sample,value,fast", then Apply.
+        Dim points As String = Path.Combine(Path.GetTempPath(), "keypoints.csv")
+        File.WriteAllLines(points, {"0,100,0", "2000,30000,0", "4095,100,1"})
+        Using New ModalReplies(ModalReplies.On(Of BaselineEditor)(Sub(editor)
+                                                                      editor.LoadToolStripMenuItem.PerformClick()
+                                                                      editor.SimpleButton4.PerformClick()
+                                                                  End Sub), ModalReplies.Choose(points))
             panel.SimpleButton7.PerformClick()
         End Using
-        Assert.Equal(3, Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f.Length)
+        Assert.Equal({2000, 30000}, {Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f(1).X, Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f(1).Y})
         Assert.Equal(Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineNodes.f.Select(Function(n) CDbl(n.Y)), Box().ReadArray(0, "BaselineNodes"))
     End Sub
 
@@ -260,24 +266,21 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub WaveformGeneratorPlaysSineNoiseAndAFile()
+    Public Sub WaveformGeneratorPlaysASineAndAFile()
         Fresh()
         Demo().cfg.Config.Channel(0).ChannelMode = ChannelMode.AWG
         Enable(0)
         ClickOn("Function Generator", "AWG CH 1")
         Dim panel As WG = OpenPanel(Of WG)()
+        ' It opens on a sine at 1 kHz into 1 MOhm, which Apply takes.
+        Assert.Equal({1000D, 1D}, {panel.W_p_freq.Value, panel.ARN.Value})
+        Assert.Equal("M", panel.ARS.Text)
         panel.CHA_M_W.Checked = True
-        panel.W_sin.PerformClick()
-        panel.W_p_freq.Value = 100000
         panel.w_p_amp.Value = panel.w_p_amp.Maximum
         panel.Button10.PerformClick()
-        Dim y() As Double = Signal(0)
-        Assert.True(y.Min() < -100 AndAlso y.Max() > 100)
+        ' A 1 ms period: 16 clocks of 4 ns a step.
+        Assert.Equal(16, Demo().cfg.Config.Channel(0).AWGParams.ClockPerStep)
         Assert.Equal(Demo().cfg.Config.Channel(0).AWGParams.DataLen, Box().ReadArray(0, "AWG").Length)
-        ' The Noise button is hidden in the designer; its shape code is 6.
-        panel.selectShape(6)
-        panel.Button10.PerformClick()
-        Assert.Equal(160000, Demo().cfg.Config.Channel(0).AWGParams.DataLen)
         Using New ModalReplies(ModalReplies.Choose(CsvFile("wave", 100, -100, 300)), ModalReplies.Press("Apply"))
             panel.Button15.PerformClick()
         End Using

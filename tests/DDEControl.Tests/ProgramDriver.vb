@@ -133,14 +133,15 @@ End Module
 ''' </summary>
 Friend NotInheritable Class ModalReplies
     Implements IDisposable
-    Private ReadOnly replies As New Queue(Of Func(Of Form, Boolean))
+    Private ReadOnly replies As New Queue(Of Func(Of Form, Action))
     Private ReadOnly seen As New HashSet(Of Form)
-    Private ReadOnly answers As New Dictionary(Of Form, Func(Of Form, Boolean))
+    Private ReadOnly answers As New Dictionary(Of Form, Action)
     Private ReadOnly answered As New Dictionary(Of Form, Date)
     Private WithEvents Timer As New Timer With {.Interval = 30}
     Public ReadOnly Said As New List(Of String)
 
-    Sub New(ParamArray replies() As Func(Of Form, Boolean))
+    ''' <summary>Each reply gives what it does to a window it knows, and Nothing for another.</summary>
+    Sub New(ParamArray replies() As Func(Of Form, Action))
         For Each reply In replies
             Me.replies.Enqueue(reply)
         Next
@@ -155,10 +156,13 @@ Friend NotInheritable Class ModalReplies
     End Property
 
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
-        ' A window shown again (the program's own file dialogs are) is a new one.
+        ' A window shown again (the program's file dialogs are) is a new one.
         seen.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In New List(Of Form)(answers.Keys)
-            If Not f.Visible Then answers.Remove(f)
+            If Not f.Visible Then
+                answers.Remove(f)
+                answered.Remove(f)
+            End If
         Next
         For Each f As Form In New ArrayList(Application.OpenForms)
             If Not f.Modal Or Not f.Visible Then Continue For
@@ -167,19 +171,28 @@ Friend NotInheritable Class ModalReplies
                 If text IsNot Nothing Then Said.Add(CStr(text.GetValue(f)))
             End If
             If answers.ContainsKey(f) Then
-                ' Still open a second after its reply (a file dialog that took the click for its
-                ' folder list): the reply again.
-                If answered(f).AddSeconds(1) < Date.Now Then
-                    answered(f) = Date.Now
-                    answers(f).Invoke(f)
-                End If
+                ' A file dialog still open a second after its answer took the click for its folder
+                ' list: the answer again.
+                If Not answered.ContainsKey(f) Or Not f.GetType().FullName.Contains("CommonDialog") Then Continue For
+                If answered(f).AddSeconds(1) > Date.Now Then Continue For
+                answered.Remove(f)
             ElseIf replies.Count = 0 Then
-                f.Close()
-            ElseIf replies.Peek()(f) Then
-                answers(f) = replies.Dequeue()
-                answered(f) = Date.Now
+                answers(f) = AddressOf f.Close
+            Else
+                Dim act As Action = replies.Peek()(f)
+                If act Is Nothing Then Continue For
+                replies.Dequeue()
+                answers(f) = act
             End If
+            ' Outside the tick, so a window the answer opens is answered by a later tick.
+            f.BeginInvoke(New Action(Of Form)(AddressOf Answer), f)
         Next
+    End Sub
+
+    Private Sub Answer(f As Form)
+        If Not answers.ContainsKey(f) Then Return
+        answers(f).Invoke()
+        answered(f) = Date.Now
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -187,31 +200,30 @@ Friend NotInheritable Class ModalReplies
     End Sub
 
     ''' <summary>Clicks the window's button with this caption.</summary>
-    Shared Function Press(caption As String) As Func(Of Form, Boolean)
+    Shared Function Press(caption As String) As Func(Of Form, Action)
         Return Function(f)
                    Dim button As Button = FindAll(Of Button)(f).Find(Function(b) b.Text = caption)
-                   If button Is Nothing Then Return False
-                   button.PerformClick()
-                   Return True
+                   If button Is Nothing Then Return Nothing
+                   Return AddressOf button.PerformClick
                End Function
     End Function
 
     ''' <summary>Types the path as the file name of a file dialog and confirms it.</summary>
-    Shared Function Choose(path As String) As Func(Of Form, Boolean)
+    Shared Function Choose(path As String) As Func(Of Form, Action)
         Return Function(f)
-                   If Not f.GetType().FullName.Contains("CommonDialog") Then Return False
-                   FindAll(Of ComboBox)(f).Find(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   FindAll(Of Button)(f).Find(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
-                   Return True
+                   If Not f.GetType().FullName.Contains("CommonDialog") Then Return Nothing
+                   Return Sub()
+                              FindAll(Of ComboBox)(f).Find(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                              FindAll(Of Button)(f).Find(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                          End Sub
                End Function
     End Function
 
     ''' <summary>Acts on the program's own window of type T.</summary>
-    Shared Function [On](Of T As Form)(act As Action(Of T)) As Func(Of Form, Boolean)
+    Shared Function [On](Of T As Form)(act As Action(Of T)) As Func(Of Form, Action)
         Return Function(f)
-                   If Not TypeOf f Is T Then Return False
-                   act(DirectCast(f, T))
-                   Return True
+                   If Not TypeOf f Is T Then Return Nothing
+                   Return Sub() act(DirectCast(f, T))
                End Function
     End Function
 End Class

@@ -44,7 +44,7 @@ Public Class BaselineCtrl
         Dim ch As Integer
         Globals.GetSNandCHFromAddressString(Address, sn, ch)
         Try
-            For ind = 0 To Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes.f.Length Step 1
+            For ind = 0 To Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes.f.Length - 1 Step 1
                 Pego1.PeData.X(0, ind) = Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes.f(ind).X
                 Pego1.PeData.Y(0, ind) = Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes.f(ind).Y
             Next
@@ -127,7 +127,7 @@ Public Class BaselineCtrl
         grafico.PeData.Points = 4096
         ' Seeds a placeholder ramp: Y = ind * 10 up to index 799 (7990), then 0. replot replaces
         ' it with the channel's nodes.
-        For ind = 0 To 4096 Step 1
+        For ind = 0 To 4095 Step 1
             grafico.PeData.X(0, ind) = ind
             If ind < 800 Then
                 grafico.PeData.Y(0, ind) = ind * 10
@@ -303,9 +303,13 @@ Public Class BaselineCtrl
         Globals.GetSNandCHFromAddressString(Address, sn, ch)
         Dim baseline_window As BaselineEditor = New BaselineEditor(Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration, Address)
         ' ShowDialog blocks, so newBl and newBlk are read only after the editor closes.
-        If baseline_window.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If baseline_window.ShowDialog() <> DialogResult.OK Then
+            baseline_window.Dispose()
+            Exit Sub
+        End If
         Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineNodes = baseline_window.newBl
         Globals.FindEmulatorBySN(sn).cfg.Config.Channel(ch).BaselineConfiguration.BaselineKeyNodes = baseline_window.newBlk
+        baseline_window.Dispose()
 
         ' Redraws from the new nodes before they are sent to the emulator.
         replot()

@@ -26,7 +26,7 @@ Public Class BaselineEditor
         grafico.PeData.Subsets = 1
         grafico.PeData.Points = 4096 '(0-4095)
 
-        For i As Integer = 0 To 4096
+        For i As Integer = 0 To 4095
             grafico.PeData.X(0, i) = i
             grafico.PeData.Y(0, i) = 0
         Next i
@@ -116,6 +116,11 @@ Public Class BaselineEditor
             Dim M As Double
             ' Indices 0 to 4096, the same span newBl.f is sized to.
             Dim my_t(4096) As Integer
+            For i As Integer = 0 To 4096
+                If i < 4096 Then Pesgo1.PeData.Y(0, i) = 0
+                newBl.f(i).Y = 0
+                newBl.f(i).speed = 0
+            Next i
             Dim N As Integer = CType(Val(DGW.Item("Sample", DGW.Rows.Count - 2).Value), Integer)
 
             ' The grid's last row is its empty new-entry row, so the last real point sits at
@@ -132,7 +137,7 @@ Public Class BaselineEditor
                 ' Slope between two key points. For example, (0,0) to (4090,65535) gives M of
                 ' about 16.023, so sample 2045 gets 32767.5, stored as 32768 after Integer
                 ' rounding.
-                M = (y2 - y1) / (x2 - x1)
+                If x2 = x1 Then M = 0 Else M = (y2 - y1) / (x2 - x1)
                 Dim interp As Integer = DGW(2, r).Value
 
                 ' Both ends are included, so a shared key sample is written twice, and the
@@ -179,7 +184,7 @@ Public Class BaselineEditor
             ' writes rows 0 to 4095.
             If x1 > 4095 Then X2 = 4095 Else X2 = x1 - 1
             For i = 0 To X2
-                sw.Write(DGW.Rows(i).Cells(0).Value & "," & DGW.Rows(i).Cells(1).Value & "," & DGW.Rows(i).Cells(2).Value & vbCrLf)
+                If Not DGW.Rows(i).IsNewRow Then sw.Write(DGW.Rows(i).Cells(0).Value & "," & DGW.Rows(i).Cells(1).Value & "," & DGW.Rows(i).Cells(2).Value & vbCrLf)
             Next i
             sw.Close()
         Catch ex As Exception
@@ -306,6 +311,7 @@ Public Class BaselineEditor
                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     End Try
                 End While
+                MyReader.Close()
             End If
             CalcolaBaseline()
         End If

@@ -133,6 +133,13 @@ Public Class Calibration
         Dim offhs0, offhs1, offhv0, offhv1 As Double
         Dim AdjusthsCoeff0, AdjusthsCoeff3, AdjusthvCoeff0, AdjusthvCoeff3 As Double
 
+        For Each t As String In New String() {CH1v_0.Text, CH1v_1.Text, CH1v_2.Text, CH1v_3.Text, CH2v_0.Text, CH2v_1.Text, CH2v_2.Text, CH2v_3.Text}
+            If Not IsNumeric(t) Then
+                MsgBox("Every reading must be a number.")
+                Exit Sub
+            End If
+        Next
+
         'Calculates the rapport and offset between reads and Theoric values
         'HS
         k = ((CDbl(CH1v_1.Text) - CDbl(CH1v_0.Text)) / 30000)
@@ -141,8 +148,7 @@ Public Class Calibration
         ks0 = k / 1000
 
         ' Offset steps that would bring the output to 0 mV. With the numbers above this is -10 /
-        ' 0.05 = -200. Equal readings make k zero, so the results become infinite or NaN. CDbl
-        ' throws on empty or non-numeric text.
+        ' 0.05 = -200. Equal readings make k zero, so the results become infinite or NaN.
         offhs0 = (CDbl(CH1v_0.Text) / k) * -1
 
         'HV

@@ -1,7 +1,7 @@
 Public Class ChMainCtrl
     ''' <summary>
-    ''' Set while code moves a track bar, so the bar's change handler does not write its coarse step
-    ''' value back over the exact value in the edit box.
+    ''' Set while code moves a track bar or refreshes the volts box, so their change handlers do not
+    ''' write a coarse or rounded value back over the exact value in the edit box.
     ''' </summary>
     Dim BARDisabled As Boolean = False
     ''' <summary>
@@ -120,8 +120,8 @@ Public Class ChMainCtrl
         Dim CH As Integer 'Channel number, 0..n
         GetSNandCHFromAddressString(Address, SN, CH)
 
-        ToggleSwitch1.IsOn = FindEmulatorBySN(SN).cfg.Config.Channel(CH).Enable
         ch_mode.SelectedIndex = FindEmulatorBySN(SN).cfg.Config.Channel(CH).ChannelMode
+        ToggleSwitch1.IsOn = FindEmulatorBySN(SN).cfg.Config.Channel(CH).Enable
         ch_range.SelectedIndex = FindEmulatorBySN(SN).cfg.Config.Channel(CH).OutputConfiguration.ChannelRange
         ToggleSwitch2.IsOn = FindEmulatorBySN(SN).cfg.Config.Channel(CH).OutputConfiguration.FilterAA
         ToggleSwitch3.IsOn = FindEmulatorBySN(SN).cfg.Config.Channel(CH).OutputConfiguration.FilterOut
@@ -143,9 +143,9 @@ Public Class ChMainCtrl
         ' Offset is stored only in LSB and clamped to the emulator's offset range before anything
         ' else uses it.
         CalcEdit2.Value = FindEmulatorBySN(SN).CB_ClampToRange(Capabilities.PARAM_GLOBAL_OFFSET, CalcEdit2.Value)
+        BARDisabled = True
         ' Volts shown to 4 decimals, for display only.
         CalcEdit3.Value = Math.Round(FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions.LSBToV(CalcEdit2.Value), 4)
-        BARDisabled = True
         ' Offset bar spans -16384 to 16384 LSB.
         TrackBarControl2.Value = LSBToTrackBar(CalcEdit2.Value, -16384, 16384, TrackBarControl2.Properties.Minimum, TrackBarControl2.Properties.Maximum)
         BARDisabled = False
@@ -158,7 +158,9 @@ Public Class ChMainCtrl
         GetSNandCHFromAddressString(Address, SN, CH)
         ' The volts box never writes to the config itself. Setting the LSB box runs its handler,
         ' which clamps, refreshes this box and pushes the update.
-        CalcEdit2.Value = FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions.VToLSB(CalcEdit3.Value)
+        If (BARDisabled = False) Then
+            CalcEdit2.Value = FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions.VToLSB(CalcEdit3.Value)
+        End If
     End Sub
 
     Private Sub CalcEdit2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalcEdit2.Validated

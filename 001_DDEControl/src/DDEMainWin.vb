@@ -226,7 +226,7 @@ Partial Public Class DDEMainWin
         Dim aux As GeneralSettings
         aux = FindEmulatorBySN(CGV.selectedSN).cfg.Config
         bin.Serialize(stream, aux)
-        My.Computer.FileSystem.WriteAllBytes(currentPath, stream.GetBuffer, False)
+        My.Computer.FileSystem.WriteAllBytes(currentPath, stream.ToArray, False)
 
 
     End Sub
@@ -276,7 +276,7 @@ Partial Public Class DDEMainWin
             Dim aux As GeneralSettings
             aux = FindEmulatorBySN(CGV.selectedSN).cfg.Config
             bin.Serialize(stream, aux)
-            My.Computer.FileSystem.WriteAllBytes(currentPath, stream.GetBuffer, False)
+            My.Computer.FileSystem.WriteAllBytes(currentPath, stream.ToArray, False)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class DDEMainWin
 
             savefile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\RENVOLOR\.config\" + Config.SerialNumber + ".dde"
 
-            My.Computer.FileSystem.WriteAllBytes(savefile, stream.GetBuffer, False)
+            My.Computer.FileSystem.WriteAllBytes(savefile, stream.ToArray, False)
         Next
 
     End Sub
@@ -490,15 +490,14 @@ Partial Public Class DDEMainWin
         SelCH = CGV.GetCurrentCh(0)
         GetSNandCHFromAddressString(SelCH, SN, CH)
 
-        FindEmulatorBySN(SN).cfg.Config.Channel(0).Enable = CH1ON.Checked
+        FindEmulatorBySN(SN).cfg.Config.Channel(CH).Enable = CH1ON.Checked
 
-        FindEmulatorBySN(SN).cfg.Config.Channel(1).Enable = CH2ON.Checked
         FindEmulatorBySN(SN).Update_Generals(CH)
 
         SelCH = CGV.GetCurrentCh(1)
         GetSNandCHFromAddressString(SelCH, SN, CH)
 
-        FindEmulatorBySN(SN).cfg.Config.Channel(1).Enable = CH2ON.Checked
+        FindEmulatorBySN(SN).cfg.Config.Channel(CH).Enable = CH2ON.Checked
         FindEmulatorBySN(SN).Update_Generals(CH)
 
 

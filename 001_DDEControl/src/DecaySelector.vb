@@ -59,11 +59,11 @@ Class DecaySelector
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         'Add
         For Each row As DataGridViewRow In DGW1.SelectedRows
-            ' Res starts at 0, so a row gets no broadening until eres changes.
-            DGW3.Rows.Add(nome.Text & " (G)", row.Cells("Energy").Value, row.Cells("IntensityC").Value, Activity.Value, 0)
+            ' Res starts at the current eres value.
+            DGW3.Rows.Add(nome.Text & " (G)", row.Cells("Energy").Value, row.Cells("IntensityC").Value, Activity.Value, eres.Value)
         Next
         For Each row As DataGridViewRow In DGW2.SelectedRows
-            DGW3.Rows.Add(nome.Text & " (X)", row.Cells("Energy").Value, row.Cells("IntensityC").Value, Activity.Value, 0)
+            DGW3.Rows.Add(nome.Text & " (X)", row.Cells("Energy").Value, row.Cells("IntensityC").Value, Activity.Value, eres.Value)
         Next
 
     End Sub
@@ -170,7 +170,7 @@ Class DecaySelector
     Private Sub eres_ValueChanged(sender As Object, e As EventArgs) Handles eres.ValueChanged
         'Change all resolutions
         For Each cicli As DataGridViewRow In DGW3.Rows
-            ' Only rows already listed are changed. Rows added later start at 0.
+            ' Only rows already listed are changed. Rows added later take eres when added.
             cicli.Cells("Res").Value = eres.Value
         Next
     End Sub

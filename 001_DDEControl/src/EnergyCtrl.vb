@@ -335,7 +335,7 @@ Public Class EnergyCtrl
                 UpdateCtrlParams()
             End If
         Catch ex As Exception
-
+            MsgBox("Spectrum could not be applied: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -451,7 +451,7 @@ Public Class EnergyCtrl
                     ' At 2,000,000 points or more the sequence goes to the device unrepeated, and
                     ' its length must be a multiple of 16; otherwise nothing is stored or sent.
                     If (editor.Seq.length Mod 16 <> 0) Then
-                        MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.YesNoCancel)
+                        MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.Exclamation)
                         Exit Sub
                     Else
                         FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSequence = editor.Seq
@@ -466,7 +466,7 @@ Public Class EnergyCtrl
 
             End If
         Catch ex As Exception
-
+            MsgBox("Sequence could not be loaded: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub

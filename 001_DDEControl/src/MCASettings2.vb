@@ -158,8 +158,12 @@ Public Class MCASettings2
     ''' the slider.
     ''' </summary>
     Private Sub RangeTrackBarControl1_EditValueChanged(sender As Object, e As EventArgs) Handles RangeTrackBarControl1.EditValueChanged
-        CalcEdit9.Value = RangeTrackBarControl1.Value.Maximum
-        CalcEdit10.Value = RangeTrackBarControl1.Value.Minimum
+        Dim range As DevExpress.XtraEditors.Repository.TrackBarRange = RangeTrackBarControl1.Value
+        Dim prevPreventUpdate As Boolean = PreventUpdate
+        PreventUpdate = True
+        CalcEdit9.Value = range.Maximum
+        CalcEdit10.Value = range.Minimum
+        PreventUpdate = prevPreventUpdate
         UpdateCtrlParams()
     End Sub
 

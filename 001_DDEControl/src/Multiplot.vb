@@ -357,7 +357,9 @@ Public Class multiplot
         If IsNothing(old_selection) Then
             InibitUpdate = False
             cc.plotMode = multiplot.plotMode.RealtimeEnergyOnly
-            tileNavPane.SelectedElement = tileNavPane.Categories(0).Items(0)
+            If tileNavPane.Categories.Count > 0 Then
+                tileNavPane.SelectedElement = tileNavPane.Categories(0).Items(0)
+            End If
             Exit Sub
         End If
         For Each i In tileNavPane.Categories
@@ -457,7 +459,7 @@ Public Class multiplot
         ' runs past the end.
         ReDim averaged_waveform(CurEmulator.cfg.Config.MCAChannel.Traces(0).Points.Length - 1)
         ResetAverage()
-        average_enable = disc_pileup
+        discard_pileup = disc_pileup
         average_target = total
         average_file = file
         tager_memory = total
@@ -773,16 +775,16 @@ Public Class multiplot
             End If
 
             Dim rate0, rate1 As Object
-            ' Read on every tick, in every mode, so osat1 and osat2 below track the latest value.
+            ' Read on every tick, in every mode. Outside rate history, osat1 and osat2 below track
+            ' the latest value.
             Dim sat0 As Object = CurEmulator.cfg.Config.Channel(0).Debug.Status.sat_event
             Dim sat1 As Object = CurEmulator.cfg.Config.Channel(1).Debug.Status.sat_event
             If cc.plotMode = plotMode.RateHistory Then
                 Dim ts As TimeSpan
                 ts = Now - olddatatime
 
-                ' At most one history point per second. Because osat1 and osat2 are updated on
-                ' every tick, the pushed saturation difference covers only the interval since the
-                ' previous tick.
+                ' At most one history point per second. osat1 and osat2 are updated only when a
+                ' point is due, so the pushed saturation difference covers the whole interval.
                 If ts.TotalMilliseconds > 1000 Then
 
                     ' With both channels disabled nothing is pushed, but olddatatime still
@@ -802,11 +804,14 @@ Public Class multiplot
                         main_pannelH.PushData(0, rate0, sat0 - osat1, CurEmulator.cfg.Config.Channel(0).Debug.Status.cnt_event, rate1, sat1 - osat2, CurEmulator.cfg.Config.Channel(1).Debug.Status.cnt_event)
                     End If
                     olddatatime = Now
+                    osat1 = sat0
+                    osat2 = sat1
                 End If
 
+            Else
+                osat1 = sat0
+                osat2 = sat1
             End If
-            osat1 = sat0
-            osat2 = sat1
         End If
         Timer1.Enabled = True
     End Sub

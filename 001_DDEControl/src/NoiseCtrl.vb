@@ -194,11 +194,15 @@ Public Class NoiseCtrl
         grafico.PeData.Subsets = 1
         grafico.PeData.Points = 1024
 
-        For i = 0 To 1024
+        For i = 0 To 1023
             grafico.PeData.X(0, i) = i
             ' A sin(x)/x shape centred on point 512. For example, i = 532 gives 16384·sin(1)/π ≈
-            ' 4389.
-            grafico.PeData.Y(0, i) = 16384 * Math.Sin((i - 512) * 0.05) / (0.05 * Math.PI * (i - 512))
+            ' 4389. At point 512 the curve takes its limit value, 16384/π.
+            If i = 512 Then
+                grafico.PeData.Y(0, i) = 16384 / Math.PI
+            Else
+                grafico.PeData.Y(0, i) = 16384 * Math.Sin((i - 512) * 0.05) / (0.05 * Math.PI * (i - 512))
+            End If
         Next
 
 
@@ -335,6 +339,7 @@ Public Class NoiseCtrl
             FindEmulatorBySN(mySN).Update_Noise_Interference(myCH)
 
         End If
+        sf.Dispose()
     End Sub
 
     Private Sub CalcEdit2_EditValueChanged(sender As Object, e As EventArgs) Handles CalcEdit2.EditValueChanged

@@ -63,6 +63,8 @@ Class PeriodicTable
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If Not IsNothing(connObj) Then connObj.Dispose()
         End Try
 
     End Sub
@@ -143,6 +145,8 @@ Class PeriodicTable
             RADION_PEEKISOTOPE.WebBrowser1.Refresh()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            connObj.Dispose()
         End Try
 
 
@@ -198,6 +202,8 @@ Class PeriodicTable
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            connObj.Dispose()
         End Try
 
     End Sub
@@ -237,6 +243,8 @@ Class PeriodicTable
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            connObj.Dispose()
         End Try
 
     End Function
@@ -289,6 +297,8 @@ Class PeriodicTable
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            connObj.Dispose()
         End Try
 
     End Sub
@@ -340,6 +350,8 @@ Class PeriodicTable
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            connObj.Dispose()
         End Try
     End Sub
 

@@ -119,7 +119,7 @@ Public Class SequenceImporter
         ' Zero placeholder data, shown until a constructor replaces the point count and values.
         grafico.PeData.Subsets = 1
         grafico.PeData.Points = 1024
-        For I = 0 To 1024
+        For I = 0 To 1023
             grafico.PeData.X(0, I) = I
             grafico.PeData.Y(0, I) = 0
         Next

@@ -23,7 +23,7 @@ Partial Public Class ShapeCtrl
             Dim i As Integer
             ' Placeholder curve 16384 * e^(-0.005 * i). For example, i = 0 gives 16384, i = 200
             ' gives about 6027 and i = 400 gives about 2217.
-            For i = 0 To 1024
+            For i = 0 To 1023
                 .PeData.X(0, i) = i
                 .PeData.Y(0, i) = 16384 * Math.Exp(-0.005 * i)
             Next

@@ -301,9 +301,8 @@ Public Class TestTool
         End If
 
 
-        ' This block sets only the two Din pins. Dout modes are not touched, so they keep whatever
-        ' the previously selected tab left, for example AcceptedTrigger_0/_1 when coming from
-        ' PageIndex 5.
+        ' This block sets the two Din pins and disables both Dout pins, so none of the Dout modes
+        ' left by the previously selected tab carries over.
         If e.PageIndex = 6 Then
 
             Dim i As Integer
@@ -328,6 +327,8 @@ Public Class TestTool
                 ' Pin 0 maps to OutputVETO1 and pin 1 to OutputVETO2.
                 FindEmulatorBySN(SN).cfg.Config.GlobalConfiguration.DinPin(0).DinMode = DinModes.OutputVETO1
                 FindEmulatorBySN(SN).cfg.Config.GlobalConfiguration.DinPin(1).DinMode = DinModes.OutputVETO2
+                FindEmulatorBySN(SN).cfg.Config.GlobalConfiguration.DoutPin(0).DoutMode = DoutModes.Disabled
+                FindEmulatorBySN(SN).cfg.Config.GlobalConfiguration.DoutPin(1).DoutMode = DoutModes.Disabled
             Next
         End If
 

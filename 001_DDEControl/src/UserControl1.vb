@@ -186,7 +186,7 @@ Public Class UserControl1
                     Return False
                 End If
             ElseIf widgetName = "connection" Then
-                If IsNothing(SearchWidgetByTag("connection").address) Then
+                If IsNothing(SearchWidgetByTag(address & "\\" & widgetName).address) Then
                     Dim newwidget As WidgetObject
                     newwidget.control = New listofemulator
                     newwidget.address = address

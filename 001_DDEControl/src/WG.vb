@@ -434,9 +434,9 @@ Public Class WG
 
             CalculateSin(VtoLSB(ADJLoadi(0, Convert.ToDouble(w_p_amp.Value))) / times2, VtoLSB(ADJLoadi(0, Convert.ToDouble(W_p_offset.Value))),
              Convert.ToDouble(W_p_freq.Value), Convert.ToDouble(W_p_phase.Value), W_p_autophase.Checked, arr, length, zeroc, timescale)
-            ' CHA_CLKPERSTEP accepts 1 to 10000. The timescale is about 15867 / freq, so any
-            ' frequency below about 1.59 Hz makes it larger than 10000 (1 Hz gives 15867), and
-            ' this assignment then throws. The assignment also raises CHA_CLKPERSTEP_ValueChanged.
+            ' CHA_CLKPERSTEP accepts 1 to 10000. The timescale is about 15867 / freq, and the
+            ' calculators cap it at the control's maximum, so this assignment stays in range.
+            ' The assignment also raises CHA_CLKPERSTEP_ValueChanged.
             CHA_CLKPERSTEP.Value = timescale
         End If
 
@@ -588,6 +588,7 @@ Public Class WG
     Public Sub CalculateSaw(Amp As Double, offset As Double, freq As Double, phase As Double, DC As Double, ByRef points() As Integer, ByRef length As Integer, ByRef zerocrossing As Integer, ByRef timescale As Integer)
 
         Dim di1 = Math.Ceiling((2 * Math.PI * freqCLK / freq) / (0.99 * memorylimit))
+        If di1 > CHA_CLKPERSTEP.Maximum Then di1 = CHA_CLKPERSTEP.Maximum
         If di1 > 1 Then
 
             timescale = di1
@@ -605,7 +606,7 @@ Public Class WG
 
         ' The loop steps 0.1 sample over one period, for 10× oversampling. It starts at half a
         ' period, where shift is 0.5, so the table begins at 0, rises to +Amp, wraps to -Amp and
-        ' ends back near 0. After scaling, the period is at most about 15757 samples, so j stays
+        ' ends back near 0. After scaling, the period is at most about 25000 samples, so j stays
         ' well inside temporary's 1000001 slots.
         For i = periodgen / 2 To 1 * periodgen + periodgen / 2 Step 0.1
 
@@ -617,8 +618,8 @@ Public Class WG
         ' filtro esponenziale releatiu alla frequenza di campionamento
         Dim smoothing As Double = 0.7
 
-        For i = 1 To j - 1 Step stepgen
-            temporary(i) = ((1 - smoothing) * temporary(i - 1) + smoothing * temporary(i))
+        For i = stepgen To j - 1 Step stepgen
+            temporary(i) = ((1 - smoothing) * temporary(i - stepgen) + smoothing * temporary(i))
         Next
         Dim k As Integer = 0
         ' Every 10th oversampled value becomes one output sample, so length is about periodgen +
@@ -637,6 +638,7 @@ Public Class WG
     Public Sub CalculateTRI(Amp As Double, offset As Double, freq As Double, phase As Double, DC As Double, ByRef points() As Integer, ByRef length As Integer, ByRef zerocrossing As Integer, ByRef timescale As Integer)
 
         Dim di1 = Math.Ceiling((2 * Math.PI * freqCLK / freq) / (0.99 * memorylimit))
+        If di1 > CHA_CLKPERSTEP.Maximum Then di1 = CHA_CLKPERSTEP.Maximum
         If di1 > 1 Then
 
             timescale = di1
@@ -675,8 +677,8 @@ Public Class WG
         Dim smoothing As Double = 0.5
 
 
-        For i = 1 To j - 1 Step stepgen
-            temporary(i) = ((1 - smoothing) * temporary(i - 1) + smoothing * temporary(i))
+        For i = stepgen To j - 1 Step stepgen
+            temporary(i) = ((1 - smoothing) * temporary(i - stepgen) + smoothing * temporary(i))
         Next
         Dim k As Integer = 0
         For i = 0 To j - 1 Step stepgen
@@ -696,6 +698,7 @@ Public Class WG
         rise As Double, fall As Double, ByRef points() As Integer, ByRef length As Integer, ByRef zerocrossing As Integer, ByRef timescale As Integer)
 
         Dim di1 = Math.Ceiling((2 * Math.PI * freqCLK / freq) / (0.99 * memorylimit))
+        If di1 > CHA_CLKPERSTEP.Maximum Then di1 = CHA_CLKPERSTEP.Maximum
         If di1 > 1 Then
 
             timescale = di1
@@ -765,6 +768,7 @@ Public Class WG
     Public Sub CalculateSINC(Amp As Double, offset As Double, freq As Double, tau As Double, DC As Double, ByRef points() As Integer, ByRef length As Integer, ByRef zerocrossing As Integer, ByRef timescale As Integer)
         Try
             Dim di1 = Math.Ceiling((2 * Math.PI * freqCLK / freq) / (0.99 * memorylimit))
+            If di1 > CHA_CLKPERSTEP.Maximum Then di1 = CHA_CLKPERSTEP.Maximum
             If di1 > 1 Then
 
                 timescale = di1
@@ -799,8 +803,8 @@ Public Class WG
             Dim smoothing As Double = 0.5
             Dim maxfound As Integer = -100000
 
-            For i = 1 To j - 1 Step stepgen
-                temporary(i) = ((1 - smoothing) * temporary(i - 1) + smoothing * temporary(i))
+            For i = stepgen To j - 1 Step stepgen
+                temporary(i) = ((1 - smoothing) * temporary(i - stepgen) + smoothing * temporary(i))
                 If (maxfound < temporary(i)) Then
                     maxfound = temporary(i)
                 End If
@@ -866,6 +870,7 @@ Public Class WG
     Public Sub CalculateSin(Amp As Double, offset As Double, freq As Double, phase As Double, autoph As Boolean, ByRef points() As Integer, ByRef length As Integer, ByRef zerocrossing As Integer, ByRef timescale As Integer)
 
         Dim di1 = Math.Ceiling((2 * Math.PI * freqCLK / freq) / (0.99 * memorylimit))
+        If di1 > CHA_CLKPERSTEP.Maximum Then di1 = CHA_CLKPERSTEP.Maximum
         If di1 > 1 Then
 
             timescale = di1
@@ -883,7 +888,7 @@ Public Class WG
         Dim BESTA As Double
         Dim mindiff As Double = 100000
         If (autoph = False) Then
-            ' With scaling applied, the period is at most about 15757 samples, so at least 6
+            ' With scaling applied, the period is at most about 25000 samples, so at least 4
             ' periods are searched. Converting the bound to Integer rounds, so one more period
             ' than fits may be tried.
             For i As Integer = 1 To memorylimit / targetperiod
@@ -1303,7 +1308,7 @@ Public Class WG
         currentFileA = params.SeqFile.path
         currentFileAname = params.SeqFile.FriendlyName
 
-        ' Data holds the encoded codes, so negative samples plot near 65535 here.
+        ' Data holds the encoded codes, so they are turned back into signed values for the preview.
         If (params.AVG_MODE = AVGMODE.FILE) Then
             CHAWAVE.PeData.Subsets = 1 ' Initial Number of Subsets
             CHAWAVE.PeData.Points = params.DataLenOriginal ' Initial Data points in each Subset
@@ -1312,7 +1317,11 @@ Public Class WG
 
 
                 CHAWAVE.PeData.X(0, i) = i
-                CHAWAVE.PeData.Y(0, i) = params.Data(i)
+                If params.Data(i) > 32767 Then
+                    CHAWAVE.PeData.Y(0, i) = params.Data(i) - 65535
+                Else
+                    CHAWAVE.PeData.Y(0, i) = params.Data(i)
+                End If
 
 
             Next
@@ -1406,6 +1415,13 @@ Public Class WG
         Dim sequenceImporter As New SequenceImporter()
         If sequenceImporter.ShowDialog() = DialogResult.OK Then
 
+            Dim seqLen As Integer = sequenceImporter.Seq.length
+            If seqLen > 32000000 Then seqLen = 32000000 - 1
+            If seqLen >= 2000000 AndAlso seqLen Mod 16 <> 0 Then
+                MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+
             currentFileA = sequenceImporter.SeqFile.path
             currentFileAname = sequenceImporter.SeqFile.FriendlyName
 
@@ -1471,10 +1487,10 @@ Public Class WG
 
                 params.DataLen = SequenceAmplitudeLenA * 16
             Else
-                ' Files of 2000000 samples or more that are not a multiple of 16 are refused. The
-                ' buffer, preview, file name and mode radio have already been switched by this
-                ' point.
-                MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.YesNoCancel)
+                ' Files of 2000000 samples or more that are not a multiple of 16 are refused. They
+                ' are already turned away before the buffer, preview, file name and mode radio
+                ' are switched.
+                MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 

@@ -121,6 +121,7 @@ Public Class c_plot1
                 ' The log branch runs only when SetVLogLin was given a nonzero value and this
                 ' chart's method is LineHiLoLog; otherwise Y is converted by y_mode.
                 If (_loglin = 0 Or Pego(id).PePlot.Method <> SGraphPlottingMethod.LineHiLoLog) Then
+                    Pego(id).PeGrid.Configure.YAxisScaleControl = Enums.ScaleControl.Normal
                     If y_mode = YAxeScale.yLSB Then Pego(id).PeData.Y(0, i) = y(i) * ysc
                     If y_mode = YAxeScale.yVolt Then Pego(id).PeData.Y(0, i) = emu.cfg.Config.Channel(channel).Conversions.LSBToV(y(i)) * ysc
                     If y_mode = YAxeScale.yKeV Then Pego(id).PeData.Y(0, i) = emu.cfg.Config.Channel(channel).Conversions.LSBToKeV(y(i)) * ysc

@@ -315,6 +315,7 @@ Public Class EnergyCtrl
             Next
             Pego1.Refresh()
         End If
+        editor.Dispose()
     End Sub
 
     Private Sub SimpleButton7_Click(sender As Object, e As EventArgs) Handles SimpleButton7.Click
@@ -334,6 +335,7 @@ Public Class EnergyCtrl
                 Pego1.PeString.MainTitle = FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum.Name
                 UpdateCtrlParams()
             End If
+            editor.Dispose()
         Catch ex As Exception
             MsgBox("Spectrum could not be applied: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -358,6 +360,7 @@ Public Class EnergyCtrl
                 FindEmulatorBySN(SN).Update_Energy_Spectrum(CH)
                 UpdateCtrlParams()
             End If
+            editor.Dispose()
         End If
         If FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum.isValid And FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum.SpectraType = SpectraTypeEnum.Peaks Then
             Dim editor As New SpectrumComposer(FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.LoadedSpectrum, FindEmulatorBySN(SN).cfg.Config.Channel(CH).EnergyConfiguration.EnergySpectrumFile, FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions)
@@ -368,6 +371,7 @@ Public Class EnergyCtrl
                 FindEmulatorBySN(SN).Update_Energy_Spectrum(CH)
                 UpdateCtrlParams()
             End If
+            editor.Dispose()
         End If
     End Sub
 
@@ -385,6 +389,7 @@ Public Class EnergyCtrl
             UpdateCtrlParams()
             Pego1.Refresh()
         End If
+        editor.Dispose()
     End Sub
 
     ''' <summary>
@@ -467,6 +472,8 @@ Public Class EnergyCtrl
             End If
         Catch ex As Exception
             MsgBox("Sequence could not be loaded: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            editor.Dispose()
         End Try
 
     End Sub

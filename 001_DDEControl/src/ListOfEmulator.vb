@@ -329,6 +329,7 @@ Public Class listofemulator
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         Dim uuu As New AddByIp(Me)
         uuu.ShowDialog()
+        uuu.Dispose()
     End Sub
 
     Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridView1.KeyDown

@@ -23,6 +23,7 @@ Partial Public Class ShapeCtrl
         If (newsape.ShowDialog = Windows.Forms.DialogResult.OK) Then
             FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id) = newsape.selShape
         End If
+        newsape.Dispose()
         replot()
         UpdateCtrlParams()
     End Sub

@@ -1419,6 +1419,7 @@ Public Class WG
             If seqLen > 32000000 Then seqLen = 32000000 - 1
             If seqLen >= 2000000 AndAlso seqLen Mod 16 <> 0 Then
                 MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.Exclamation)
+                sequenceImporter.Dispose()
                 Exit Sub
             End If
 
@@ -1503,6 +1504,7 @@ Public Class WG
             ' SeqFile is recorded whether or not the device was written.
             FindEmulatorBySN(sn).cfg.Config.Channel(ch).AWGParams.SeqFile = sequenceImporter.SeqFile
         End If
+        sequenceImporter.Dispose()
     End Sub
 
     ''' <summary>

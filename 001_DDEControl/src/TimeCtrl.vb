@@ -129,7 +129,9 @@ Public Class TimeCtrl
                 FindEmulatorBySN(SN).Update_Time(CH)
             End If
         Catch ex As Exception
-
+            MsgBox("Sequence could not be loaded: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            editor.Dispose()
         End Try
     End Sub
 

@@ -18,6 +18,8 @@ Public Class PanelTests
         panel.CalcEdit1.Value = 2
         Assert.InRange(Signal(0).Max(), 2 * peak - 200, 2 * peak + 200)
         panel.CalcEdit2.Value = 1000
+        ' The offset is kept as typed, not as its rounded volts read back.
+        Assert.Equal(1000, Demo().cfg.Config.Channel(0).OutputConfiguration.Offset)
         Assert.InRange(Signal(0)(0), 999, 1001)
         panel.CalcEdit1.Value = 9
         Assert.Equal(5, panel.CalcEdit1.Value)
@@ -34,6 +36,13 @@ Public Class PanelTests
         MainWindow().CH1ON.Checked = False
         Assert.False(Demo().cfg.Config.Channel(0).Enable)
         Assert.Equal(0, Signal(0).Max())
+        ' A channel in the generator's mode opens with its output on, and keeps it on.
+        Fresh()
+        Demo().cfg.Config.Channel(0).ChannelMode = ChannelMode.AWG
+        Enable(0)
+        ClickOn("Configuration", "General Settings")
+        OpenPanel(Of ChMainCtrl)().CalcEdit1.Value = 2
+        Assert.True(Demo().cfg.Config.Channel(0).Enable)
     End Sub
 
     <Fact>
@@ -153,6 +162,15 @@ Public Class PanelTests
         End Using
         Assert.Equal({2000, 30000}, {Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f(1).X, Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineKeyNodes.f(1).Y})
         Assert.Equal(Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineNodes.f.Select(Function(n) CDbl(n.Y)), Box().ReadArray(0, "BaselineNodes"))
+        ' Key points that end at sample 1000 leave the samples after it at 0, not at the last curve's values.
+        File.WriteAllLines(points, {"0,100,0", "1000,500,0"})
+        Using New ModalReplies(ModalReplies.On(Of BaselineEditor)(Sub(editor)
+                                                                      editor.LoadToolStripMenuItem.PerformClick()
+                                                                      editor.SimpleButton4.PerformClick()
+                                                                  End Sub), ModalReplies.Choose(points))
+            panel.SimpleButton7.PerformClick()
+        End Using
+        Assert.Equal({500, 0}, {Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineNodes.f(1000).Y, Demo().cfg.Config.Channel(0).BaselineConfiguration.BaselineNodes.f(2000).Y})
     End Sub
 
     <Fact>
@@ -287,6 +305,11 @@ Public Class PanelTests
         Assert.True(panel.CHA_M_F.Checked)
         Assert.Equal(48, Box().ReadArray(0, "AWG").Length)
         Assert.Equal(New Double() {100, -100, 300}, Signal(0).Distinct().OrderBy(Function(v) Math.Abs(v)).ToArray())
+        ' At 1 Hz, the lowest, a step takes 10000 clocks, the most the box holds.
+        panel.CHA_M_W.Checked = True
+        panel.W_p_freq.Value = 1
+        panel.Button10.PerformClick()
+        Assert.Equal(10000, Demo().cfg.Config.Channel(0).AWGParams.ClockPerStep)
     End Sub
 
     <Fact>
@@ -318,6 +341,9 @@ Public Class PanelTests
         filter.ComboBoxEdit3.SelectedIndex = 2
         filter.CalcEdit6.Value = 20
         Assert.Equal(2, Demo().cfg.Config.MCAChannel.RunControl.ELimit)
+        ' Both ends of the energy window moved at once are both kept.
+        filter.RangeTrackBarControl1.Value = New DevExpress.XtraEditors.Repository.TrackBarRange(100, 2000)
+        Assert.Equal({100, 2000}, {Demo().cfg.Config.MCAChannel.RunControl.Emin, Demo().cfg.Config.MCAChannel.RunControl.Emax})
         Demo().ResetSpectrum()
         ClickRibbon("Start")
         WaitFor(Function()

@@ -35,7 +35,7 @@ Public Class ConfigurationTests
     End Function
 
     ''' <summary>
-    ''' J02: Exit asks first (No keeps the window); closing the window saves every connected
+    ''' Exit asks first (No keeps the window); closing the window saves every connected
     ''' instrument's settings. SaveOnExit is that step, called here without closing the window the
     ''' other tests share.
     ''' </summary>
@@ -54,7 +54,7 @@ Public Class ConfigurationTests
         End Using
     End Sub
 
-    ''' <summary>J08: New, confirmed, puts the selected instrument back to the defaults and closes the panels.</summary>
+    ''' <summary>New, confirmed, puts the selected instrument back to the defaults and closes the panels.</summary>
     <Fact>
     Public Sub NewRestoresTheDefaults()
         Dim emu As EmulatorController = FindEmulatorBySN(CGV.GetCurrentEmulator)
@@ -69,7 +69,7 @@ Public Class ConfigurationTests
     End Sub
 
     ''' <summary>
-    ''' J10 and J09: Save As writes the configuration, Load Configuration brings it back; a file that
+    ''' Save As writes the configuration, Load Configuration brings it back; a file that
     ''' is not a configuration is refused with the program's message and changes nothing.
     ''' </summary>
     <Fact>
@@ -104,7 +104,7 @@ Public Class ConfigurationTests
         End Try
     End Sub
 
-    ''' <summary>J45: the exported .des is the MCA spectrum's counts, encrypted with the program's passphrase.</summary>
+    ''' <summary>The exported .des is the MCA spectrum's counts, encrypted with the program's passphrase.</summary>
     <Fact>
     Public Sub ExportedSpectrumHoldsTheCounts()
         Dim main As DDEMainWin = MainWindow()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 7: the spectrum and shape editors, reached from the Energy and Shape panels; the dialogs a
+''' The spectrum and shape editors, reached from the Energy and Shape panels; the dialogs a
 ''' job opens are answered as a user would.
 ''' </summary>
 Public Class EditorTests

@@ -21,7 +21,7 @@ Public Class ConnectionTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>J04: Rescan lists the demo and the settings file's USB instruments with model, licence and bus address.</summary>
+    ''' <summary>Rescan lists the demo and the settings file's USB instruments with model, licence and bus address.</summary>
     <Fact>
     Public Sub RescanListsTheInstruments()
         Dim panel As listofemulator = Assistant()
@@ -35,7 +35,7 @@ Public Class ConnectionTests
     End Sub
 
     ''' <summary>
-    ''' J05: a double-click connects and switches: the ribbon follows the model, the plot lists the
+    ''' A double-click connects and switches: the ribbon follows the model, the plot lists the
     ''' instrument, and the settings it had at the last exit come back (channels off).
     ''' </summary>
     <Fact>
@@ -70,7 +70,7 @@ Public Class ConnectionTests
     End Sub
 
     ''' <summary>
-    ''' J06: Add... finds the Ethernet instrument at the settings file's address and lists it; a
+    ''' Add... finds the Ethernet instrument at the settings file's address and lists it; a
     ''' wrong port is answered "Unable to locate the instrument.".
     ''' </summary>
     <Fact>
@@ -96,7 +96,7 @@ Public Class ConnectionTests
         Assert.Equal("DT5850D rev. A(TRIAL)|Ethernet\\NI05E003", e003.ProductName & "|" & e003.Address)
     End Sub
 
-    ''' <summary>J07: Disconnect removes the instrument and falls back to the DEMO, which has no Disconnect.</summary>
+    ''' <summary>Disconnect removes the instrument and falls back to the DEMO, which has no Disconnect.</summary>
     <Fact>
     Public Sub DisconnectFallsBackToTheDemo()
         Dim panel As listofemulator = Assistant()
@@ -109,7 +109,7 @@ Public Class ConnectionTests
         Assert.False(Rows(panel).Find(Function(r) r.ID = "NI05D001").Connect)
     End Sub
 
-    ''' <summary>J54: the activation window shows the instrument not activated, and a code is refused.</summary>
+    ''' <summary>The activation window shows the instrument not activated, and a code is refused.</summary>
     <Fact>
     Public Sub ActivationIsNotGrantedAndCodesAreRefused()
         MainWindow()

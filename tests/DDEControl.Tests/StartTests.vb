@@ -1,5 +1,5 @@
 Public Class StartTests
-    ''' <summary>J01: the start window controls the DEMO instrument and plots its live loop-back spectrum.</summary>
+    ''' <summary>The start window controls the DEMO instrument and plots its live loop-back spectrum.</summary>
     <Fact>
     Public Sub StartShowsTheDemoInstrumentAndItsLiveSpectrum()
         Dim main As DDEMainWin = MainWindow()
@@ -36,7 +36,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ''' <summary>J03: About shows the splash with the version and the credits, and its button closes it.</summary>
+    ''' <summary>About shows the splash with the version and the credits, and its button closes it.</summary>
     <Fact>
     Public Sub AboutShowsVersionAndCredits()
         Dim ver As String = Nothing, credits As String = Nothing
@@ -53,7 +53,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' J11: the CH 1 / CH 2 selectors choose the channels a settings button opens; with Auto Close Tab
+    ''' The CH 1 / CH 2 selectors choose the channels a settings button opens; with Auto Close Tab
     ''' a panel of another type closes the others, with Keep Open Tab they stay; in correlation mode
     ''' Same the second channel has no panels of its own.
     ''' </summary>

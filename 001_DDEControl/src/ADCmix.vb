@@ -114,7 +114,7 @@ Public Class ADCmix
         UpdateCtrlParams()
     End Sub
 
-    Private Sub shape_mode_SelectedIndexChanged(sender As Object, e As EventArgs) Handles idin.SelectedIndexChanged
+    Private Sub idin_SelectedIndexChanged(sender As Object, e As EventArgs) Handles idin.SelectedIndexChanged
         UpdateCtrlParams()
     End Sub
 

@@ -213,7 +213,7 @@ Public Class PlotHist
 
     End Sub
 
-    Private Sub Pesgo2_Click(sender As Object, e As EventArgs) Handles Pego3.Click
+    Private Sub Pego3_Click(sender As Object, e As EventArgs) Handles Pego3.Click
     End Sub
 
     Private Sub Pego2_Click(sender As Object, e As EventArgs) Handles Pego2.Click

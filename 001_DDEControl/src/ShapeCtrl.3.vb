@@ -273,7 +273,7 @@ Partial Public Class ShapeCtrl
 
     End Sub
 
-    Private Sub XtraTabControl1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TabledControl1.Click
+    Private Sub TabledControl1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TabledControl1.Click
 
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class ShapeCtrl
     ''' UpdateCtrlParams. The branches give each index its meaning: 0 to 2 use the rise and fall
     ''' edits, 3 uses only the first custom shape, and 4 and 5 use all four.
     ''' </summary>
-    Private Sub energy_mode_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles shape_mode.SelectedIndexChanged
+    Private Sub shape_mode_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles shape_mode.SelectedIndexChanged
         ' Resets every highlight and color first, so nothing stays violet from the previous mode.
         LabelControl2.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular)
         LabelControl2.ForeColor = System.Drawing.Color.Black

@@ -69,7 +69,7 @@ Partial Public Class ShapeCtrl
         CreateCustom(0)
     End Sub
 
-    Private Sub CalcEdit3_EditValueChanged(sender As Object, e As EventArgs) Handles Prob0.EditValueChanged
+    Private Sub Prob0_EditValueChanged(sender As Object, e As EventArgs) Handles Prob0.EditValueChanged
         BARDisabled = True
         ' The edit uses four units per trackbar step, so its limit is the trackbar's current
         ' cascaded maximum times 4. For example, a maximum of 25 allows 0–100. An out-of-range
@@ -304,7 +304,7 @@ Partial Public Class ShapeCtrl
         CalcEdit3.Value = index
     End Sub
 
-    Private Sub CalcEdit3_EditValueChanged_1(sender As Object, e As EventArgs) Handles CalcEdit3.EditValueChanged
+    Private Sub CalcEdit3_EditValueChanged(sender As Object, e As EventArgs) Handles CalcEdit3.EditValueChanged
         Dim SN As String
         Dim CH As Integer
         GetSNandCHFromAddressString(Address, SN, CH)

@@ -160,8 +160,8 @@ Public Class listofemulator
     End Sub
     Public Sub ManualAdd(ByVal ip As String, ByVal port As Integer)
         ' Only a positive return is reported as failure. Zero or negative returns show nothing.
-        Dim uuu As Integer = EmulatorDiscovery.ManualAdd(ip, port)
-        If uuu > 0 Then
+        Dim errorcode As Integer = EmulatorDiscovery.ManualAdd(ip, port)
+        If errorcode > 0 Then
             MsgBox("Unable to locate the instrument.", MsgBoxStyle.Critical)
 
         End If
@@ -327,9 +327,9 @@ Public Class listofemulator
     End Sub
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
-        Dim uuu As New AddByIp(Me)
-        uuu.ShowDialog()
-        uuu.Dispose()
+        Dim addwindow As New AddByIp(Me)
+        addwindow.ShowDialog()
+        addwindow.Dispose()
     End Sub
 
     Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridView1.KeyDown

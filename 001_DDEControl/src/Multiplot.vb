@@ -301,13 +301,12 @@ Public Class multiplot
     Private InibitUpdate As Boolean = False
     Private old_selection As NavElement = Nothing
     ''' <summary>
-    ''' Loopback read buffers, 4097 elements each: prova1/prova2 hold the spectra and prova3/prova4
-    ''' the signals for channels 0/1.
+    ''' Loopback read buffers, 4097 elements each, for channels 0/1.
     ''' </summary>
-    Dim prova1(4096) As Double
-    Dim prova2(4096) As Double
-    Dim prova3(4096) As Double
-    Dim prova4(4096) As Double
+    Dim spectrum0(4096) As Double
+    Dim spectrum1(4096) As Double
+    Dim signal0(4096) As Double
+    Dim signal1(4096) As Double
     Dim ScaleMode As Integer
     Dim olddatatime As Date
     ''' <summary>
@@ -434,7 +433,7 @@ Public Class multiplot
     ''' Keeps the requested wave count, because average_target counts down to 0. StopAverage divides
     ''' by this value.
     ''' </summary>
-    Private tager_memory As Integer
+    Private target_memory As Integer
 
 
     Public Sub ResetAverage()
@@ -462,7 +461,7 @@ Public Class multiplot
         discard_pileup = disc_pileup
         average_target = total
         average_file = file
-        tager_memory = total
+        target_memory = total
         average_enable = True
 
 
@@ -486,7 +485,7 @@ Public Class multiplot
             ' Each accepted wave adds Points(i)/v_max, which is 1.0 at its peak. For example, with
             ' 100 waves the peak sum is 100, so 100 * 32768 / 100 = 32768. A sample at half the
             ' peak gives 16384.
-            averaged_waveform(i) = Math.Round(averaged_waveform(i) * (2 ^ 15) / tager_memory)
+            averaged_waveform(i) = Math.Round(averaged_waveform(i) * (2 ^ 15) / target_memory)
 
         Next
         Dim allstring As String = ""
@@ -659,37 +658,37 @@ Public Class multiplot
                     ' In Same mode, channel 0 is read once and copied into the channel 1 buffers,
                     ' so both columns show identical data.
                     If (CurEmulator.cfg.Config.CorrelationConfiguration.CorrelationMode = CorrelationMode.Same) Then
-                        CurEmulator.LoopbackGetSpectrum(prova1, 0)
+                        CurEmulator.LoopbackGetSpectrum(spectrum0, 0)
 
-                        For k As Integer = 0 To prova2.Length - 1
-                            prova2(k) = prova1(k)
+                        For k As Integer = 0 To spectrum1.Length - 1
+                            spectrum1(k) = spectrum0(k)
                         Next
 
-                        CurEmulator.LoopbackGetSignal(prova3, 0)
+                        CurEmulator.LoopbackGetSignal(signal0, 0)
 
-                        For k As Integer = 0 To prova3.Length - 1
-                            prova4(k) = prova3(k)
+                        For k As Integer = 0 To signal0.Length - 1
+                            signal1(k) = signal0(k)
                         Next
 
                     Else
                         ' For AWG channels no spectrum is read, and their buffer keeps its
                         ' previous contents.
                         If Not CurEmulator.cfg.Config.Channel(0).ChannelMode = ChannelMode.AWG Then
-                            CurEmulator.LoopbackGetSpectrum(prova1, 0)
+                            CurEmulator.LoopbackGetSpectrum(spectrum0, 0)
                         End If
 
                         If Not CurEmulator.cfg.Config.Channel(1).ChannelMode = ChannelMode.AWG Then
-                            CurEmulator.LoopbackGetSpectrum(prova2, 1)
+                            CurEmulator.LoopbackGetSpectrum(spectrum1, 1)
                         End If
 
-                        CurEmulator.LoopbackGetSignal(prova3, 0)
-                        CurEmulator.LoopbackGetSignal(prova4, 1)
+                        CurEmulator.LoopbackGetSignal(signal0, 0)
+                        CurEmulator.LoopbackGetSignal(signal1, 1)
                     End If
                 Else
-                    ' On single-channel instruments prova2 and prova4 are never written here.
-                    CurEmulator.LoopbackGetSpectrum(prova1, 0)
+                    ' On single-channel instruments spectrum1 and signal1 are never written here.
+                    CurEmulator.LoopbackGetSpectrum(spectrum0, 0)
 
-                    CurEmulator.LoopbackGetSignal(prova3, 0)
+                    CurEmulator.LoopbackGetSignal(signal0, 0)
                 End If
             End If
             Dim xXAxisUnit As c_plot1.XAxeScale
@@ -720,33 +719,33 @@ Public Class multiplot
                 ' goes there.
                 If cc.chn = 1 Then
                     If (cc.ch1 = True) Then
-                        main_pannel.PlotStandard(0, prova1, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
+                        main_pannel.PlotStandard(0, spectrum0, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
                     End If
 
                     If (cc.ch2 = True) Then
-                        main_pannel.PlotStandard(0, prova2, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
+                        main_pannel.PlotStandard(0, spectrum1, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
                     End If
 
                 End If
                 If cc.chn = 2 Then
-                    main_pannel.PlotStandard(0, prova1, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
-                    main_pannel.PlotStandard(1, prova2, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
+                    main_pannel.PlotStandard(0, spectrum0, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
+                    main_pannel.PlotStandard(1, spectrum1, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
 
                 End If
             End If
             If cc.plotMode = plotMode.RealtimeSignalOnly Then
                 If cc.chn = 1 Then
                     If (cc.ch1 = True) Then
-                        main_pannel.PlotStandard(0, prova3, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
+                        main_pannel.PlotStandard(0, signal0, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
                     End If
 
                     If (cc.ch2 = True) Then
-                        main_pannel.PlotStandard(0, prova4, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
+                        main_pannel.PlotStandard(0, signal1, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
                     End If
                 End If
                 If cc.chn = 2 Then
-                    main_pannel.PlotStandard(0, prova3, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
-                    main_pannel.PlotStandard(1, prova4, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
+                    main_pannel.PlotStandard(0, signal0, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
+                    main_pannel.PlotStandard(1, signal1, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
 
                 End If
             End If
@@ -754,22 +753,22 @@ Public Class multiplot
                 If cc.chn = 1 Then
 
                     If (cc.ch1 = True) Then
-                        main_pannel.PlotStandard(0, prova1, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
-                        main_pannel.PlotStandard(1, prova3, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
+                        main_pannel.PlotStandard(0, spectrum0, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
+                        main_pannel.PlotStandard(1, signal0, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
                     End If
 
                     If (cc.ch2 = True) Then
-                        main_pannel.PlotStandard(0, prova2, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
-                        main_pannel.PlotStandard(1, prova4, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
+                        main_pannel.PlotStandard(0, spectrum1, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
+                        main_pannel.PlotStandard(1, signal1, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
                     End If
                 End If
 
                 If cc.chn = 2 Then
 
-                    main_pannel.PlotStandard(0, prova1, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
-                    main_pannel.PlotStandard(1, prova3, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
-                    main_pannel.PlotStandard(2, prova2, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
-                    main_pannel.PlotStandard(3, prova4, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
+                    main_pannel.PlotStandard(0, spectrum0, xXAxisUnit, yXAxisUnit, 4, 1, 0, CurEmulatorName)
+                    main_pannel.PlotStandard(1, signal0, xXAxisUnitS, yXAxisUnitS, 4, 1, 0, CurEmulatorName)
+                    main_pannel.PlotStandard(2, spectrum1, xXAxisUnit, yXAxisUnit, 4, 1, 1, CurEmulatorName)
+                    main_pannel.PlotStandard(3, signal1, xXAxisUnitS, yXAxisUnitS, 4, 1, 1, CurEmulatorName)
 
                 End If
             End If

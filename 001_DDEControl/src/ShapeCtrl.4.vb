@@ -8,22 +8,22 @@ Partial Public Class ShapeCtrl
         Dim CH As Integer
         GetSNandCHFromAddressString(Address, SN, CH)
 
-        Dim newsape As Object
+        Dim newshape As Object
         ' The editor starts blank when the slot is invalid or holds a Custom shape. Shapes
         ' imported from CSV are stored as Custom, so they open here as a new shape rather than for
         ' editing.
         If FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).isValid = False Or FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id).CustomShapeMode = CustomShapeMode.Custom Then
-            newsape = New ShapeEditor(FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions)
+            newshape = New ShapeEditor(FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions)
         Else
-            newsape = New ShapeEditor(FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id), FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions)
+            newshape = New ShapeEditor(FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id), FindEmulatorBySN(SN).cfg.Config.Channel(CH).Conversions)
         End If
 
         ' On cancel the stored shape is kept, but the plot and the parameters are refreshed either
         ' way.
-        If (newsape.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id) = newsape.selShape
+        If (newshape.ShowDialog = Windows.Forms.DialogResult.OK) Then
+            FindEmulatorBySN(SN).cfg.Config.Channel(CH).ShapeConfiguration.CustomShape(id) = newshape.selShape
         End If
-        newsape.Dispose()
+        newshape.Dispose()
         replot()
         UpdateCtrlParams()
     End Sub

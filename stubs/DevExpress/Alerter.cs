@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraBars.Alerter library (pop-up notices), written from the calls the DDE Control
-// program (001_DDEControl/src) makes. A notice is a small window at the bottom right of the screen that closes by
+// program (DDE_Control) makes. A notice is a small window at the bottom right of the screen that closes by
 // itself after a few seconds or when clicked; notices shown together stack upwards.
 using System;
 using System.Collections.Generic;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.LookAndFeel library (skin settings), written from the calls the DDE Control program
-// (001_DDEControl/src) makes. Skins are not drawn here: the settings are kept and the controls keep the system look.
+// (DDE_Control) makes. Skins are not drawn here: the settings are kept and the controls keep the system look.
 using System.ComponentModel;
 
 namespace DevExpress.LookAndFeel

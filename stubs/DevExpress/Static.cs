@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress skin registration calls (DevExpress.UserSkins.BonusSkins and
-// DevExpress.Skins.SkinManager), written from the calls the DDE Control program (001_DDEControl/src) makes.
+// DevExpress.Skins.SkinManager), written from the calls the DDE Control program (DDE_Control) makes.
 // The stand-in controls draw with the system look, so there are no skins to register or enable.
 
 namespace DevExpress.UserSkins

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.Utils library (super tooltips, appearance and text options, shared enums),
-// written from the calls the DDE Control program (001_DDEControl/src) makes.
+// written from the calls the DDE Control program (DDE_Control) makes.
 using System;
 using System.Collections.Generic;
 using System.Drawing;

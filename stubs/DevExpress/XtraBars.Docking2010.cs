@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraBars.Docking2010 and DevExpress.XtraBars.Docking libraries (document manager with
-// its widget and tabbed views, dock manager), written from the calls the DDE Control program (001_DDEControl/src)
+// its widget and tabbed views, dock manager), written from the calls the DDE Control program (DDE_Control)
 // makes. The widget view is the one that shows documents: a scrolling column of captioned panels, one per document,
 // each with its own height and caption colour and a close button on its caption.
 using System;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraBars.Navigation library (the tile navigation pane with its categories, items and
-// buttons), written from the calls the DDE Control program (001_DDEControl/src) makes.
+// buttons), written from the calls the DDE Control program (DDE_Control) makes.
 // The pane is one bar: its main buttons on the left, then each category's caption followed by its item tiles in the
 // tiles' colours, and the right-aligned buttons at the right. Clicking a tile selects it.
 using System;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraBars.Ribbon library (ribbon form, ribbon with pages and groups, application menu,
-// radial menu, status bar), written from the calls the DDE Control program (001_DDEControl/src) makes.
+// radial menu, status bar), written from the calls the DDE Control program (DDE_Control) makes.
 // Built on plain WinForms: the ribbon is a TabControl docked at the top, one tab per page, the groups side by side
 // on it, each group a panel of its items' controls with its caption below; the application button opens a menu of
 // the application menu's items; the status bar is a StatusStrip docked at the bottom.

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraBars library (the bar items a ribbon shows: buttons, toggle switches, edit items,
-// status captions), written from the calls the DDE Control program (001_DDEControl/src) makes.
+// status captions), written from the calls the DDE Control program (DDE_Control) makes.
 // Each item draws itself as plain WinForms controls; one item may be shown in several places (ribbon group,
 // application menu, status bar), and every view follows the item's caption, glyph, state and visibility.
 using System;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraCharts library (chart control with series of points), written from the calls the
-// DDE Control program (001_DDEControl/src) makes. Each series is drawn as bars (or a line) of its points' first
+// DDE Control program (DDE_Control) makes. Each series is drawn as bars (or a line) of its points' first
 // values over a zero-based value axis.
 using System;
 using System.Collections.Generic;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraEditors.Controls library (editor buttons, radio items, editor enums),
-// written from the calls the DDE Control program (001_DDEControl/src) makes.
+// written from the calls the DDE Control program (DDE_Control) makes.
 using System;
 using System.Collections.ObjectModel;
 

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraEditors.Repository library (editor settings objects: the editors' Properties and
-// the ribbon's repository items), written from the calls the DDE Control program (001_DDEControl/src) makes.
+// the ribbon's repository items), written from the calls the DDE Control program (DDE_Control) makes.
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;

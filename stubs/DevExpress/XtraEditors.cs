@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraEditors library (editors, buttons, labels, panels, forms), written from the calls
-// the DDE Control program (001_DDEControl/src) makes. Each editor is the nearest WinForms control; the value events
+// the DDE Control program (DDE_Control) makes. Each editor is the nearest WinForms control; the value events
 // fire on user edits and on programmatic sets, but only when the value really changes.
 using System;
 using System.ComponentModel;

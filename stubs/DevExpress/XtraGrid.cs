@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraGrid library (grid control and grid view over a list of records), written from the
-// calls the DDE Control program (001_DDEControl/src) makes. Built on DataGridView: setting DataSource to a list of
+// calls the DDE Control program (DDE_Control) makes. Built on DataGridView: setting DataSource to a list of
 // records makes one column per public property of the record type, in declaration order (Image properties as image
 // columns), and one row per record; row handle i is record i.
 using System;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraLayout library (layout control, items, groups), written from the calls the DDE
-// Control program (001_DDEControl/src) makes. The controls keep their own designer (auto-scaled) bounds, but reach to
+// Control program (DDE_Control) makes. The controls keep their own designer (auto-scaled) bounds, but reach to
 // the control's right indent; the layout control draws each item's caption (Text) left of its control, on its rows.
 using System.Collections.ObjectModel;
 using System.ComponentModel;

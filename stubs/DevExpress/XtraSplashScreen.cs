@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraSplashScreen library (SplashScreenManager), written from the calls the DDE Control
-// program (001_DDEControl/src) makes. ShowWaitForm shows the given form type over the parent's form without
+// program (DDE_Control) makes. ShowWaitForm shows the given form type over the parent's form without
 // blocking; CloseWaitForm closes it.
 using System;
 using System.ComponentModel;

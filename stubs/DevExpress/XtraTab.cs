@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraTab library (tab control and pages), written from the calls the DDE Control
-// program (001_DDEControl/src) makes. Page headers are drawn with each page's header font and colour; a page whose
+// program (DDE_Control) makes. Page headers are drawn with each page's header font and colour; a page whose
 // PageEnabled is False cannot be selected.
 using System;
 using System.ComponentModel;

@@ -1,5 +1,5 @@
 // Stand-in for the DevExpress.XtraWaitForm library (the "please wait" form a SplashScreenManager shows), written
-// from the calls the DDE Control program (001_DDEControl/src) makes.
+// from the calls the DDE Control program (DDE_Control) makes.
 using System.Drawing;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;

@@ -1,6 +1,6 @@
 // Stand-in for the application framework's module types (DevExpress.ExpressApp ModuleBase, ModuleTypeList,
 // IObjectSpace, Updating.ModuleUpdater, and the ValidationModule and SystemAspNetModule that the web validation module
-// requires), written from the calls the validation module (002_DevExpressExpressAppValidationWe/src) makes.
+// requires), written from the calls the validation module (DevExpress.ExpressApp.Validation.Web) makes.
 using System;
 using System.Collections.Generic;
 

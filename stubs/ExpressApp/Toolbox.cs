@@ -1,5 +1,5 @@
 // Stand-in for the designer toolbox attributes of DevExpress.Utils (ToolboxTabNameAttribute,
-// DXToolboxItemAttribute), written from the validation module's (002_DevExpressExpressAppValidationWe/src) use.
+// DXToolboxItemAttribute), written from the validation module's (DevExpress.ExpressApp.Validation.Web) use.
 using System;
 
 namespace DevExpress.Utils {

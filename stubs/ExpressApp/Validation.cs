@@ -1,6 +1,6 @@
 // Stand-in for the validation rules and results of the application framework (DevExpress.Persistent.Validation
 // IRule, a required-value rule and the host's registered rules; DevExpress.ExpressApp.Validation.AllContextsView
-// ValidationResults), written from the calls the validation module (002_DevExpressExpressAppValidationWe/src) makes.
+// ValidationResults), written from the calls the validation module (DevExpress.ExpressApp.Validation.Web) makes.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;

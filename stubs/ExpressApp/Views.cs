@@ -1,6 +1,6 @@
 // Stand-in for the application framework's views and frames (DevExpress.ExpressApp ObjectView, CompositeView,
 // DetailView, ListView, Frame, ObjectViewController<,>, Editors.ListEditor, Editors.ViewEditMode, Web.PopupWindow),
-// written from the calls the validation module (002_DevExpressExpressAppValidationWe/src) makes.
+// written from the calls the validation module (DevExpress.ExpressApp.Validation.Web) makes.
 // A frame shows one view at a time: setting a view deactivates the controllers of the old one and activates those
 // whose view and object types fit the new one.
 using System;

@@ -1,6 +1,6 @@
 // Stand-in for the web controls of DevExpress.Web (the common ASPxWebControl base with its client-side event
 // handlers, ASPxEdit with ValidationSettings and ErrorDisplayMode, ASPxGridView with SettingsEditing and DataColumns,
-// GridViewDataColumn), written from the calls the validation module (002_DevExpressExpressAppValidationWe/src) makes.
+// GridViewDataColumn), written from the calls the validation module (DevExpress.ExpressApp.Validation.Web) makes.
 // They are plain System.Web controls; the client scripts assigned to them are kept per event.
 using System;
 using System.Collections.Generic;

@@ -2,7 +2,7 @@
 // WebPropertyEditor and ISupportImmediatePostData; .Web.Editors.ASPx ASPxPropertyEditor, EditModeDataItemTemplate and
 // ASPxGridListEditor; .Web.SystemModule WebPropertyEditorImmediatePostDataController; .Web.Templates BaseXafPage;
 // .Web.Utils ClientSideEventsHelper), written from the calls the validation module
-// (002_DevExpressExpressAppValidationWe/src) makes.
+// (DevExpress.ExpressApp.Validation.Web) makes.
 using System;
 using System.Web.UI;
 using DevExpress.ExpressApp.Editors;

@@ -13,7 +13,7 @@ public class DriverHelperTests
         string config = here.Parent.Name;
         var root = here;
         while (!File.Exists(Path.Combine(root.FullName, "DDE.slnx"))) root = root.Parent;
-        return Path.Combine(root.FullName, "004_DriverOsSelect", "src", "bin", config, "net48", "DriverOsSelect.exe");
+        return Path.Combine(root.FullName, "DriverOsSelect", "bin", config, "net48", "DriverOsSelect.exe");
     }
 
     [Fact]

@@ -1415,6 +1415,8 @@ Public Class WG
         Dim sequenceImporter As New SequenceImporter()
         If sequenceImporter.ShowDialog() = DialogResult.OK Then
 
+            ' Files of 2000000 samples or more that are not a multiple of 16 are refused before
+            ' the buffer, preview, file name and mode radio are switched.
             Dim seqLen As Integer = sequenceImporter.Seq.length
             If seqLen > 32000000 Then seqLen = 32000000 - 1
             If seqLen >= 2000000 AndAlso seqLen Mod 16 <> 0 Then
@@ -1487,12 +1489,6 @@ Public Class WG
                 Next
 
                 params.DataLen = SequenceAmplitudeLenA * 16
-            Else
-                ' Files of 2000000 samples or more that are not a multiple of 16 are refused. They
-                ' are already turned away before the buffer, preview, file name and mode radio
-                ' are switched.
-                MsgBox("WARINIG. IF file sequence is > 2 Mpoints emulator uses extended memory. Your file should have a length multiple of 16. This file will be not loaded", MsgBoxStyle.Exclamation)
-                Exit Sub
             End If
 
 

@@ -239,6 +239,7 @@ Partial Public Class DDEMainWin
             User1.CloseAllWidgetExcept("", "")
             Try
                 Dim bin As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                bin.Binder = New SettingsBinder()
                 Dim saveFile() As Byte = My.Computer.FileSystem.ReadAllBytes(currentPath)
                 aux = bin.Deserialize(New IO.MemoryStream(saveFile))
 
@@ -405,6 +406,7 @@ Partial Public Class DDEMainWin
             Try
                 User1.CloseAllWidgetExcept("connection", "connection")
                 Dim bin As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                bin.Binder = New SettingsBinder()
                 Dim saveBytes() As Byte = My.Computer.FileSystem.ReadAllBytes(savefile)
                 aux = bin.Deserialize(New IO.MemoryStream(saveBytes))
 
@@ -668,5 +670,31 @@ Partial Public Class DDEMainWin
         User1.OpenCloseWidget("clkman", CGV.GetCurrentEmulator, True)
 
     End Sub
+
+    ''' <summary>
+    ''' A .dde file may name only the types a GeneralSettings is made of: the program's and the
+    ''' SDK's own, the framework's plain values, lists of these and the Image field's type.
+    ''' </summary>
+    Private Class SettingsBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            Dim t As Type = Type.GetType(typeName & ", " & assemblyName, True)
+            If Allowed(t) Then
+                Return t
+            End If
+            Throw New System.Runtime.Serialization.SerializationException("Type not allowed in a configuration file: " & typeName)
+        End Function
+
+        Private Shared Function Allowed(t As Type) As Boolean
+            If t.IsArray Then
+                Return Allowed(t.GetElementType())
+            End If
+            If t.IsGenericType Then
+                Return t.GetGenericTypeDefinition() Is GetType(List(Of )) And Allowed(t.GetGenericArguments()(0))
+            End If
+            Return t.Assembly Is GetType(GeneralSettings).Assembly Or t.Assembly Is GetType(HWVersion).Assembly Or t.IsPrimitive Or t Is GetType(String) Or t Is GetType(Image)
+        End Function
+    End Class
 
 End Class

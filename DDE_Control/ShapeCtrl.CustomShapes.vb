@@ -145,7 +145,7 @@ Partial Public Class ShapeCtrl
         If shape_mode.SelectedIndex <> 2 Then
             CalcEdit1.Value = TrackBarToLSB(TrackBarControl2.Value, 0, 1000, TrackBarControl2.Properties.Minimum, TrackBarControl2.Properties.Maximum)
         Else
-            CalcEdit1.Value = TrackBarToLSB(TrackBarControl2.Value, 0, 1000, TrackBarControl2.Properties.Minimum, TrackBarControl2.Properties.Maximum) * 0.01
+            CalcEdit1.Value = TrackBarToLSB(TrackBarControl2.Value, 0, 1000, TrackBarControl2.Properties.Minimum, TrackBarControl2.Properties.Maximum) * 0.001
         End If
     End Sub
 

@@ -101,6 +101,11 @@ Public Class PanelTests
         Dim y() As Double = Signal(0)
         Assert.InRange(y(409 + 62) / y.Max(), 0.45, 0.55)
         Assert.InRange(y(409 + 125 + 62) / y.Max(), 0.3, 0.45)
+
+        ' In the fast mode the decay bar spans 0 to 1 us, half way is 0.5 us.
+        panel.shape_mode.SelectedIndex = 2
+        panel.TrackBarControl2.Value = panel.TrackBarControl2.Properties.Maximum \ 2
+        Assert.Equal(0.5D, panel.CalcEdit1.Value)
     End Sub
 
     <Fact>

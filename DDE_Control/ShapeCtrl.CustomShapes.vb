@@ -285,7 +285,7 @@ Partial Public Class ShapeCtrl
     End Sub
 
     Private Sub SimpleButton9_Click(sender As Object, e As EventArgs) Handles SimpleButton9.Click
-        Dim max As Integer = 0
+        Dim max As Double = 0
         Dim index As Integer = 0
         Dim SN As String
         Dim CH As Integer

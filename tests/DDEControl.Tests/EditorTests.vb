@@ -198,6 +198,15 @@ Public Class EditorTests
         Assert.Equal(0, signal(trig + 20), 6)
         Assert.Equal(signal.Max(), signal(trig + 40), 6)
         Assert.Equal(0, signal(trig + 55), 6)
+
+        ' Find Peak on the first slot: the highest sample, not a later one that rounds the same.
+        panel.shape_mode.SelectedIndex = 3
+        panel.TabledControl1.SelectedTabPage = panel.XtraTabPage1
+        Using replies As New ModalReplies(ModalReplies.Choose(WriteFile("fraction.csv", "0.5", "0.9", "1.2", "1.1", "0.3")))
+            panel.SimpleButton7.PerformClick()
+        End Using
+        panel.SimpleButton9.PerformClick()
+        Assert.Equal(2D, panel.CalcEdit3.Value)
     End Sub
 
     <Fact>
